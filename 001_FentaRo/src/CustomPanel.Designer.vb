@@ -1,6 +1,7 @@
+Namespace UICustomPanel
 <Global.Microsoft.VisualBasic.CompilerServices.DesignerGenerated()> _
 Partial Class CustomPanel
-    Inherits System.Windows.Forms.Control
+    Inherits System.Windows.Forms.Panel
 
     'Control overrides dispose to clean up the component list.
     <System.Diagnostics.DebuggerNonUserCode()> _
@@ -25,3 +26,4 @@ Partial Class CustomPanel
         components = New System.ComponentModel.Container()
     End Sub
 End Class
+End Namespace

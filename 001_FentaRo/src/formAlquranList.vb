@@ -19,7 +19,7 @@ Public Class FormAlquranList
     ''' </summary>
     Private IsFormAlreadyLoad As Boolean = False
     Dim CurrentSuratImage As Bitmap = Nothing
-    Dim CurrentSuratPanel As CustomPanel = Nothing
+    Dim CurrentSuratPanel As UICustomPanel.CustomPanel = Nothing
     ''' <summary>
     ''' One scale is shared by the image and text views. At 1.0 the Arabic text is 10 + 1.0 × 10 =
     ''' 20 pt. Zoom moves it in steps of 0.2.
@@ -615,7 +615,7 @@ Public Class FormAlquranList
             '* IMAGE
             '*******************************************************************************************
             Try
-                CurrentSuratPanel = New CustomPanel
+                CurrentSuratPanel = New UICustomPanel.CustomPanel
                 CurrentSuratPanel.Parent = pnContent1
 
                 Dim i As Integer
@@ -1121,9 +1121,9 @@ Public Class FormAlquranList
     ''' </summary>
     Private Sub Do_Export(ByVal ExportTypeValue As CDefined.EExportType)
         Select Case ExportTypeValue
-            Case CDefined.EExportType.ExportToExcel
+            Case CDefined.EExportType.Excel
                 CExcel.DatagridViewToExcel(Me.DGV, "Surat Alqur'an", "Surat Alqur'an", 0, "")
-            Case CDefined.EExportType.ExportToWord
+            Case CDefined.EExportType.Word
                 CWord.DatagridViewToWord(Me.DGV, "Surat Alqur'an")
         End Select
     End Sub
