@@ -12,12 +12,12 @@ Public Class CApplication
     Public Shared ApplicationVersionMinor As String = "0.1"
 
     'Key and IV for Decrypt Encrypt
-    Public Shared SavedKeyApplicationSetting As String = "REPLACE_WITH_BASE64_KEY"
+    Public Shared SavedKeyApplicationSetting As String = "7A615g70AcbDrlR7FfQ3kISu55FUd4T/TD+E+O2+IIc="
     ''' <summary>
     ''' Both values must be Base64. Convert.FromBase64String throws otherwise, and the config
     ''' readers then only show a message box.
     ''' </summary>
-    Public Shared SavedIVApplicationSetting As String = "REPLACE_WITH_BASE64_IV"
+    Public Shared SavedIVApplicationSetting As String = "bwyJhAa6tYTzc4v0R2LMhQ=="
 
     'RTF file template
     Public Shared RTFHeaderStandard1 As String = _

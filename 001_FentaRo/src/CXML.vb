@@ -3,7 +3,7 @@ Public Class CXML
     ''' Returns False on any failure without showing a message, unlike SaveXML. The table is filled
     ''' through ReadXml.
     ''' </summary>
-    Public Shared Function LoadXML(ByRef DataTablex As DataTable, ByVal FileName As String, ByVal IsEncrypted As Boolean, Optional ByVal SavedKeyString As String = "", Optional ByVal SavedIVString As String = "") As Boolean
+    Public Shared Function LoadXML(ByRef DataTablex As DataTable, ByVal FileName As String, Optional ByVal IsEncrypted As Boolean = False, Optional ByVal SavedKeyString As String = "", Optional ByVal SavedIVString As String = "") As Boolean
         Try
             If IsEncrypted = False Then
                 DataTablex.ReadXml(FileName)
@@ -38,7 +38,7 @@ Public Class CXML
     ''' Saves the schema with the data so LoadXML can rebuild the columns. In encrypted mode the
     ''' plain XML is written first and then overwritten with its encrypted text.
     ''' </summary>
-    Public Shared Function SaveXML(ByVal DataTablex As DataTable, ByVal TableName As String, ByVal FileName As String, ByVal IsEncrypted As Boolean, Optional ByVal SavedKeyString As String = "", Optional ByVal SavedIVString As String = "") As Boolean
+    Public Shared Function SaveXML(ByVal DataTablex As DataTable, ByVal TableName As String, ByVal FileName As String, Optional ByVal IsEncrypted As Boolean = False, Optional ByVal SavedKeyString As String = "", Optional ByVal SavedIVString As String = "") As Boolean
         Try
             If IsEncrypted = False Then
                 DataTablex.TableName = TableName
