@@ -7,7 +7,7 @@ Imports System.IO
 ''' <summary>
 ''' Every member is Shared. Each call opens its own connection from CConnection.ConnectionString and
 ''' closes it in Finally. CConnection.ServerType picks the provider: MYSQL uses Connector/NET,
-''' MSSQL2000 and MSSQL2008 use SqlClient, and every other value uses OLE DB. Most methods show
+''' SQL2000 and SQL2005 use SqlClient, and every other value uses OLE DB. Most methods show
 ''' errors in a message box and do not rethrow, so callers only see the default return value.
 ''' </summary>
 Public Class CCommand
@@ -103,7 +103,7 @@ Public Class CCommand
                         End If
                     End Try
                 End With
-            Case CConnection.EServerType.MSSQL2000, CConnection.EServerType.MSSQL2008
+            Case CConnection.EServerType.SQL2000, CConnection.EServerType.SQL2005
 
                 ' Reads sysColumns.prec for the named column. Type 'U' restricts the match to user
                 ' tables. Table and column names are passed as parameters, not concatenated into
@@ -209,7 +209,7 @@ Public Class CCommand
                         End If
                     End Try
                 End With
-            Case CConnection.EServerType.MSSQL2000, CConnection.EServerType.MSSQL2008
+            Case CConnection.EServerType.SQL2000, CConnection.EServerType.SQL2005
                 ' All SQL Server ADO.net
                 Dim ADOConnection As SqlConnection
                 Dim ADOCommand As SqlCommand
@@ -318,7 +318,7 @@ Public Class CCommand
                         End If
                     End Try
                 End With
-            Case CConnection.EServerType.MSSQL2000, CConnection.EServerType.MSSQL2008
+            Case CConnection.EServerType.SQL2000, CConnection.EServerType.SQL2005
                 Dim ADOConnection As SqlConnection
                 Dim ADOCommand As SqlCommand
                 ADOConnection = New SqlConnection(CConnection.ConnectionString)
@@ -444,7 +444,7 @@ Public Class CCommand
                         End If
                     End Try
                 End With
-            Case CConnection.EServerType.MSSQL2000, CConnection.EServerType.MSSQL2008
+            Case CConnection.EServerType.SQL2000, CConnection.EServerType.SQL2005
                 Dim ADOConnection As SqlConnection
                 Dim ADOCommand As SqlCommand
                 ADOConnection = New SqlConnection(CConnection.ConnectionString)
@@ -576,7 +576,7 @@ Public Class CCommand
                         End If
                     End Try
                 End With
-            Case CConnection.EServerType.MSSQL2000, CConnection.EServerType.MSSQL2008
+            Case CConnection.EServerType.SQL2000, CConnection.EServerType.SQL2005
                 ' All SQL Server ADO.net
                 Dim ADOConnection As SqlConnection
                 Dim ADOCommand As SqlCommand
@@ -729,7 +729,7 @@ Public Class CCommand
                         End If
                     End Try
                 End With
-            Case CConnection.EServerType.MSSQL2000, CConnection.EServerType.MSSQL2008
+            Case CConnection.EServerType.SQL2000, CConnection.EServerType.SQL2005
 
                 Dim ADOConnection As SqlConnection
                 Dim ADOCommand As SqlCommand
@@ -891,7 +891,7 @@ Public Class CCommand
                         End If
                     End Try
                 End With
-            Case CConnection.EServerType.MSSQL2000, CConnection.EServerType.MSSQL2008
+            Case CConnection.EServerType.SQL2000, CConnection.EServerType.SQL2005
                 Dim ADOConnection As SqlConnection
                 Dim ADOCommand As SqlCommand
                 ADOConnection = New SqlConnection(CConnection.ConnectionString)
@@ -1004,7 +1004,7 @@ Public Class CCommand
                         End If
                     End Try
                 End With
-            Case CConnection.EServerType.MSSQL2000, CConnection.EServerType.MSSQL2008
+            Case CConnection.EServerType.SQL2000, CConnection.EServerType.SQL2005
                 Dim ADOConnection As SqlConnection
                 Dim ADOCommand As SqlCommand
                 ADOConnection = New SqlConnection(CConnection.ConnectionString)
@@ -1074,7 +1074,7 @@ Public Class CCommand
         Select Case CConnection.ServerType
             Case CConnection.EServerType.MYSQL
                 GenerateSQLInsertCommand = New MySqlCommand
-            Case CConnection.EServerType.MSSQL2000, CConnection.EServerType.MSSQL2008
+            Case CConnection.EServerType.SQL2000, CConnection.EServerType.SQL2005
                 GenerateSQLInsertCommand = New SqlCommand
             Case Else
                 GenerateSQLInsertCommand = New OleDbCommand
@@ -1170,7 +1170,7 @@ Public Class CCommand
                         MySQLConnection.Dispose()
                     End If
                 End Try
-            Case CConnection.EServerType.MSSQL2000, CConnection.EServerType.MSSQL2008
+            Case CConnection.EServerType.SQL2000, CConnection.EServerType.SQL2005
                 ' => Generate SQL Connection
                 Dim ADOConnection As SqlConnection
                 Dim ADOCommand As SqlCommand
@@ -1333,7 +1333,7 @@ Public Class CCommand
                         MySQLConnection.Dispose()
                     End If
                 End Try
-            Case CConnection.EServerType.MSSQL2000, CConnection.EServerType.MSSQL2008
+            Case CConnection.EServerType.SQL2000, CConnection.EServerType.SQL2005
 
                 Dim sqlConnection As SqlConnection
                 Dim sqlCommand As SqlCommand
@@ -1477,7 +1477,7 @@ Public Class CCommand
                     End If
                 End Try
                 Return MySQLImage
-            Case CConnection.EServerType.MSSQL2000, CConnection.EServerType.MSSQL2008
+            Case CConnection.EServerType.SQL2000, CConnection.EServerType.SQL2005
 
                 Dim sqlConnection As SqlConnection
                 Dim sqlCommand As SqlCommand

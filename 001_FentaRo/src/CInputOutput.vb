@@ -10,9 +10,9 @@ Public Class CInputOutput
         Return Output
     End Function
     Public Shared Function GetDirectoryPath(ByVal Path As String) As String
-        ' Path must contain a backslash. Otherwise trimming reaches an empty string and Remove
-        ' throws.
-        While Not Path.EndsWith("\") : Path = Path.Remove(Path.Length - 1, 1) : End While
+        ' Path must contain a backslash or a slash. Otherwise trimming reaches an empty string and
+        ' Remove throws.
+        While Not Path.EndsWith("\") AndAlso Not Path.EndsWith("/") : Path = Path.Remove(Path.Length - 1, 1) : End While
         Return Path
     End Function
     Public Shared Function GetApplicationDirectoryPath() As String
@@ -25,7 +25,7 @@ Public Class CInputOutput
         Return Nothing
     End Function
     Public Shared Function GetFileNameOnly(ByVal Path As String, Optional ByVal WithExtension As Boolean = False) As String
-        Dim StrCollection() As String = Split(Path, "\")
+        Dim StrCollection() As String = Split(Path.Replace("/", "\"), "\")
         If WithExtension Then Return StrCollection(StrCollection.Length - 1)
         ' Without the extension, the text before the first dot is kept, so "a.b.txt" gives "a".
         Return Split(StrCollection(StrCollection.Length - 1), ".")(0)
@@ -42,6 +42,23 @@ Public Class CInputOutput
                 If System.IO.File.Exists(FilesArray(Ctr)) AndAlso FilesArray(Ctr).ToString.Contains(ContainsFileText) Then System.IO.File.Delete(FilesArray(Ctr))
             Catch
             End Try
+        Next
+    End Sub
+    ''' <summary>
+    ''' Deletes the program's own temporary files, found by name in the program folder and the
+    ''' working folder: tempRTF.rtf (the Ms Word view), tempsearch&lt;n&gt; (a blob search) and
+    ''' temp&lt;n&gt;.ldb (a compact). Files that fail to delete are skipped.
+    ''' </summary>
+    Public Shared Sub DeleteTempFiles()
+        Dim Folders() As String = {GetApplicationDirectoryPath(), System.IO.Directory.GetCurrentDirectory()}
+        For Each Folder As String In Folders
+            For Each FilePath As String In System.IO.Directory.GetFiles(Folder)
+                Dim FileName As String = System.IO.Path.GetFileName(FilePath)
+                Try
+                    If FileName = "tempRTF.rtf" OrElse FileName Like "tempsearch#*" OrElse FileName Like "temp#*.ldb" Then System.IO.File.Delete(FilePath)
+                Catch
+                End Try
+            Next
         Next
     End Sub
     Public Shared Function FileToByte(ByVal Filename As String) As Byte()
