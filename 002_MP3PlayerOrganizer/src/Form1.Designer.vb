@@ -71,7 +71,7 @@ Partial Class Form1
         '
         'DGV
         '
-        Me.DGV.AutoSizeColumnsMode = System.Windows.Forms.DataGridViewAutoSizeColumnsMode.AllCells
+        Me.DGV.AutoSizeColumnsMode = System.Windows.Forms.DataGridViewAutoSizeColumnsMode.ColumnHeader
         Me.DGV.ColumnHeadersHeightSizeMode = System.Windows.Forms.DataGridViewColumnHeadersHeightSizeMode.AutoSize
         Me.DGV.Dock = System.Windows.Forms.DockStyle.Fill
         Me.DGV.Location = New System.Drawing.Point(10, 42)
