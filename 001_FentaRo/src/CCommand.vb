@@ -560,6 +560,7 @@ Public Class CCommand
                         Dim DtpX As New MySqlDataAdapter(MySQLCommand)
                         DtpX.Fill(ExecDataAdapter)
                         DtpX.Dispose()
+                        IsSuccess = True
                     Catch ex As MySqlException
                         MsgBox(ex.Message, MsgBoxStyle.Critical)
                     Catch ex As Exception
@@ -598,6 +599,7 @@ Public Class CCommand
                         Dim DtpX As New SqlDataAdapter(ADOCommand)
                         DtpX.Fill(ExecDataAdapter)
                         DtpX.Dispose()
+                        IsSuccess = True
                     Catch ex As SqlException
                         MsgBox(ex.Message, MsgBoxStyle.Critical)
                     Catch ex As Exception
@@ -638,6 +640,7 @@ Public Class CCommand
                         Dim DtpX As New OleDbDataAdapter(ADOCommand)
                         DtpX.Fill(ExecDataAdapter)
                         DtpX.Dispose()
+                        IsSuccess = True
                     Catch ex As OleDbException
                         MsgBox(ex.Message, MsgBoxStyle.Critical)
                     Catch ex As Exception
@@ -655,7 +658,6 @@ Public Class CCommand
                     End Try
                 End With
         End Select
-        IsSuccess = True
     End Function
 
     ''' <summary>
