@@ -110,7 +110,7 @@ Public Class FormAnalisa
         cbbAnalisa.SelectedIndex = 0
     End Sub
     Private Sub Load_NamaSurat()
-        Dim SQL As String = "SELECT NomorSurat,CSTR(NomorSurat)+' - '+NamaSurat as NamaSurat FROM SuratHeader"
+        Dim SQL As String = "SELECT NomorSurat,CONCAT(CSTR(NomorSurat),' - ',NamaSurat) as NamaSurat FROM SuratHeader"
         Dim dt As New DataTable
         dt = CCommand.ExecDataAdapter(SQL, False, False, Nothing)
 

@@ -346,26 +346,26 @@ Public Class FormDataList
 
         If IsShowLink Then
             If FormType = EFormType.Hadist Then
-                Command1 = "SELECT 'TITLE : ' + '(' + CSTR(HadistHeader.IDHadistHeader) + ') ' + HadistHeader.HadistHeaderTitle as HadistTitle,'BAB : ' as Bab,'" & _
-                                _strMarkedLinkStart & "' + CSTR(HadistBab.IDHadistBab) + ':' + HadistBab.HadistBabTitle + '" & _strMarkedLinkEnd & "' as IsiHadist " & _
+                Command1 = "SELECT CONCAT('TITLE : ','(',CSTR(HadistHeader.IDHadistHeader),') ',HadistHeader.HadistHeaderTitle) as HadistTitle,'BAB : ' as Bab,CONCAT('" & _
+                                _strMarkedLinkStart & "',CSTR(HadistBab.IDHadistBab),':',HadistBab.HadistBabTitle,'" & _strMarkedLinkEnd & "') as IsiHadist " & _
                            "FROM ((HadistIsi INNER JOIN HadistBab ON HadistIsi.IDHadistBab = HadistBab.IDHadistBab) " & _
                                 "INNER JOIN HadistHeader ON HadistBab.IDHadistHeader = HadistHeader.IDHadistHeader) " & _
                            "WHERE (HadistIsi.IsiHadist LIKE '%" & SqlSearchText & "%')"
             ElseIf FormType = EFormType.Artikel Then
-                Command1 = "SELECT 'TITLE : ' + '(' + CSTR(ArtikelHeader.IDArtikelHeader) + ') ' + ArtikelHeader.ArtikelHeaderTitle as ArtikelTitle,'BAB : ' as Bab,'" & _
-                                _strMarkedLinkStart & "' + CSTR(ArtikelBab.IDArtikelBab) + ':' + ArtikelBab.ArtikelBabTitle + '" & _strMarkedLinkEnd & "' as IsiArtikel " & _
+                Command1 = "SELECT CONCAT('TITLE : ','(',CSTR(ArtikelHeader.IDArtikelHeader),') ',ArtikelHeader.ArtikelHeaderTitle) as ArtikelTitle,'BAB : ' as Bab,CONCAT('" & _
+                                _strMarkedLinkStart & "',CSTR(ArtikelBab.IDArtikelBab),':',ArtikelBab.ArtikelBabTitle,'" & _strMarkedLinkEnd & "') as IsiArtikel " & _
                             "FROM ((ArtikelIsi INNER JOIN ArtikelBab ON ArtikelIsi.IDArtikelBab = ArtikelBab.IDArtikelBab) " & _
                                     "INNER JOIN ArtikelHeader ON ArtikelBab.IDArtikelHeader = ArtikelHeader.IDArtikelHeader) " & _
                             "WHERE (ArtikelIsi.IsiArtikel LIKE '%" & SqlSearchText & "%')"
             ElseIf FormType = EFormType.Motivasi Then
-                Command1 = "SELECT 'TITLE : ' + '(' + CSTR(MotivasiHeader.IDMotivasiHeader) + ') ' + MotivasiHeader.MotivasiHeaderTitle as MotivasiTitle,'BAB : ' as Bab,'" & _
-                                _strMarkedLinkStart & "' + CSTR(MotivasiBab.IDMotivasiBab) + ':' + MotivasiBab.MotivasiBabTitle + '" & _strMarkedLinkEnd & "' as IsiMotivasi " & _
+                Command1 = "SELECT CONCAT('TITLE : ','(',CSTR(MotivasiHeader.IDMotivasiHeader),') ',MotivasiHeader.MotivasiHeaderTitle) as MotivasiTitle,'BAB : ' as Bab,CONCAT('" & _
+                                _strMarkedLinkStart & "',CSTR(MotivasiBab.IDMotivasiBab),':',MotivasiBab.MotivasiBabTitle,'" & _strMarkedLinkEnd & "') as IsiMotivasi " & _
                            "FROM ((MotivasiIsi INNER JOIN MotivasiBab ON MotivasiIsi.IDMotivasiBab = MotivasiBab.IDMotivasiBab) " & _
                                 "INNER JOIN MotivasiHeader ON MotivasiBab.IDMotivasiHeader = MotivasiHeader.IDMotivasiHeader) " & _
                            "WHERE (MotivasiIsi.IsiMotivasi LIKE '%" & SqlSearchText & "%')"
             ElseIf FormType = EFormType.DongengAnak Then
-                Command1 = "SELECT 'TITLE : ' + '(' + CSTR(DongengAnakHeader.IDDongengAnakHeader) + ') ' + DongengAnakHeader.DongengAnakHeaderTitle as DongengAnakTitle,'BAB : ' as Bab,'" & _
-                                _strMarkedLinkStart & "' + CSTR(DongengAnakBab.IDDongengAnakBab) + ':' + DongengAnakBab.DongengAnakBabTitle + '" & _strMarkedLinkEnd & "' as IsiDongengAnak " & _
+                Command1 = "SELECT CONCAT('TITLE : ','(',CSTR(DongengAnakHeader.IDDongengAnakHeader),') ',DongengAnakHeader.DongengAnakHeaderTitle) as DongengAnakTitle,'BAB : ' as Bab,CONCAT('" & _
+                                _strMarkedLinkStart & "',CSTR(DongengAnakBab.IDDongengAnakBab),':',DongengAnakBab.DongengAnakBabTitle,'" & _strMarkedLinkEnd & "') as IsiDongengAnak " & _
                            "FROM ((DongengAnakIsi INNER JOIN DongengAnakBab ON DongengAnakIsi.IDDongengAnakBab = DongengAnakBab.IDDongengAnakBab) " & _
                                 "INNER JOIN DongengAnakHeader ON DongengAnakBab.IDDongengAnakHeader = DongengAnakHeader.IDDongengAnakHeader) " & _
                            "WHERE (DongengAnakIsi.IsiDongengAnak LIKE '%" & SqlSearchText & "%')"

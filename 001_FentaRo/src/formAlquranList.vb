@@ -1413,7 +1413,7 @@ Public Class FormAlquranList
     ''' </summary>
     Private Sub Find_Text(ByVal SearchText As String, ByVal TypeTerjemahID As Integer, Optional ByVal NomorSurat As Integer = -1)
         Dim sql As String
-        sql = "SELECT 'SURAT : ' + '(' + CSTR(SuratHeader.NomorSurat) + ') ' + SuratHeader.NamaSurat as NamaSurat,'Ayat : ' + CSTR(SuratTerjemah.Ayat) + '. ' as SubJudul, SuratTerjemah.IsiTerjemah as IsiSurat FROM SuratTerjemah INNER JOIN SuratHeader ON SuratTerjemah.IDSurat = SuratHeader.NomorSurat WHERE IDTypeTerjemah=" & TypeTerjemahID & " AND (IsiTerjemah LIKE '%" & SearchText.Replace("'", "''") & "%')"
+        sql = "SELECT CONCAT('SURAT : ','(',CSTR(SuratHeader.NomorSurat),') ',SuratHeader.NamaSurat) as NamaSurat,CONCAT('Ayat : ',CSTR(SuratTerjemah.Ayat),'. ') as SubJudul, SuratTerjemah.IsiTerjemah as IsiSurat FROM SuratTerjemah INNER JOIN SuratHeader ON SuratTerjemah.IDSurat = SuratHeader.NomorSurat WHERE IDTypeTerjemah=" & TypeTerjemahID & " AND (IsiTerjemah LIKE '%" & SearchText.Replace("'", "''") & "%')"
 
         Dim SqlAnd_NomorSurat As String = Nothing
         If NomorSurat <> -1 Then
