@@ -1,0 +1,69 @@
+''' <summary>
+''' Helpers for driving the programs' forms in a test. Tests run one at a time; a message box that
+''' the code opens is closed at once from another thread, its text kept in Messages.
+''' </summary>
+<Assembly: CollectionBehavior(DisableTestParallelization:=True)>
+
+Public Module UI
+    Public ReadOnly Messages As New List(Of String)
+    Private ReadOnly Closer As New Threading.Timer(AddressOf CloseMessageBoxes, Nothing, 0, 50)
+
+    ''' <summary>
+    ''' Mono's message box is a form of its own whose text is in a private field.
+    ''' </summary>
+    Private Sub CloseMessageBoxes(ByVal State As Object)
+        Try
+            For Each F As Form In Application.OpenForms.Cast(Of Form).ToList()
+                If F.GetType.Name = "MessageBoxForm" AndAlso F.IsHandleCreated AndAlso F.Tag Is Nothing Then
+                    F.Tag = "closing"
+                    SyncLock Messages
+                        Messages.Add(F.GetType.GetField("msgbox_text", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).GetValue(F))
+                    End SyncLock
+                    F.BeginInvoke(New MethodInvoker(AddressOf F.Close))
+                End If
+            Next
+        Catch ex As InvalidOperationException
+        End Try
+    End Sub
+
+    ''' <summary>
+    ''' Lets the forms handle what is waiting, for about the given time.
+    ''' </summary>
+    Public Sub Pump(Optional ByVal Milliseconds As Integer = 100)
+        Dim Until As Date = Now.AddMilliseconds(Milliseconds)
+        Do
+            Application.DoEvents()
+            Threading.Thread.Sleep(10)
+        Loop While Now < Until
+    End Sub
+
+    ''' <summary>
+    ''' Raises a control's event as a click would, through its protected On... method.
+    ''' </summary>
+    Public Sub Raise(ByVal Target As Object, ByVal MethodName As String, ByVal Args As EventArgs)
+        Target.GetType.GetMethod(MethodName, Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance Or Reflection.BindingFlags.Public, Nothing, {Args.GetType}, Nothing).Invoke(Target, {Args})
+        Pump()
+    End Sub
+
+    Public Sub Click(ByVal Target As Control)
+        Raise(Target, "OnClick", EventArgs.Empty)
+    End Sub
+
+    Public Sub ClickLink(ByVal Target As LinkLabel)
+        Raise(Target, "OnLinkClicked", New LinkLabelLinkClickedEventArgs(Target.Links(0)))
+    End Sub
+
+    Public Function OpenForm(Of T As Form)() As T
+        Return Application.OpenForms.OfType(Of T).Last()
+    End Function
+
+    ''' <summary>
+    ''' Closes every form the test left open.
+    ''' </summary>
+    Public Sub CloseAll()
+        For Each F As Form In Application.OpenForms.Cast(Of Form).ToList()
+            F.Close()
+        Next
+        Pump()
+    End Sub
+End Module
