@@ -339,7 +339,8 @@ Public Class FormAlquranList
             SqlAnd_Typesurat = Nothing
             SqlAnd_Juz = Nothing
             SqlAnd_NamaSurat = Nothing
-            SqlOrderBy = " ORDER BY NomorSurat,Juz"
+            ' The juz column is named in full, so it sorts as a number and not as the text alias.
+            SqlOrderBy = " ORDER BY NomorSurat,SuratJuz.Juz"
 
             If cbbTypeSurat.SelectedIndex > 0 Then
                 SqlAnd_Typesurat = " AND SuratHeader.IDTypeSurat=" & cbbTypeSurat.SelectedValue
@@ -625,7 +626,8 @@ Public Class FormAlquranList
 
 
                 ' Each ayat is a separate GIF file. Surah 2, ayat 5 resolves to
-                ' AyatQur'an\2\2_5.GIF under the application directory. The files for AyatStart to
+                ' AyatQur'an\2\2_5.GIF under the application directory, given to Image.FromFile with the
+                ' platform's own separator, which is the only one it takes. The files for AyatStart to
                 ' AyatEnd are merged into one bitmap.
                 SuratPictureLocation = CInputOutput.GetApplicationDirectoryPath & "AyatQur'an\"
                 SuratNameLocation = Nothing
@@ -636,7 +638,7 @@ Public Class FormAlquranList
 
                 Dim ArrSuratList As New ArrayList
                 For i = AyatStart To AyatEnd
-                    ArrSuratList.Add(SuratNameLocation & i & "." & Extension)
+                    ArrSuratList.Add((SuratNameLocation & i & "." & Extension).Replace("\", IO.Path.DirectorySeparatorChar))
                 Next
                 ' CurrentSuratImage keeps the merged bitmap so it can be saved from cmsSurahImage.
                 CurrentSuratImage = CImageManipulation.MergeImageInFolder(ArrSuratList, ImageAlignment, IsScalingImage, ScalingFactor)
@@ -1166,9 +1168,9 @@ Public Class FormAlquranList
             Exit Sub
         End If
 
-        If cbbAyat.SelectedIndex <= 1 Then
-            btPrev.Enabled = False
-        End If
+        ' The arrows follow the ayat however it was chosen, so ">" is never offered past the last.
+        btPrev.Enabled = cbbAyat.SelectedIndex > 1
+        btNext.Enabled = cbbAyat.SelectedIndex < cbbAyat.Items.Count - 1
         If cbbAyat.SelectedIndex = 0 Then
             gbNavigation.Visible = False
             gbPage.Visible = True
