@@ -6,6 +6,10 @@
 
 Public Module UI
     Public ReadOnly Messages As New List(Of String)
+    ''' <summary>
+    ''' What is typed into the next InputBox, which Mono shows as a plain form with one text box.
+    ''' </summary>
+    Public InputAnswer As String = Nothing
     Private ReadOnly Closer As New Threading.Timer(AddressOf CloseMessageBoxes, Nothing, 0, 50)
 
     ''' <summary>
@@ -20,6 +24,22 @@ Public Module UI
                         Messages.Add(F.GetType.GetField("msgbox_text", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).GetValue(F))
                     End SyncLock
                     F.BeginInvoke(New MethodInvoker(AddressOf F.Close))
+                ElseIf TypeOf F Is PrintPreviewDialog AndAlso F.IsHandleCreated AndAlso F.Tag Is Nothing Then
+                    F.Tag = "previewed"
+                    SyncLock Messages
+                        Messages.Add("Print preview: " & F.Text)
+                    End SyncLock
+                    F.BeginInvoke(New MethodInvoker(Sub()
+                                                        Application.DoEvents()
+                                                        F.Close()
+                                                    End Sub))
+                ElseIf F.GetType Is GetType(Form) AndAlso F.Modal AndAlso InputAnswer IsNot Nothing AndAlso F.IsHandleCreated AndAlso F.Tag Is Nothing Then
+                    F.Tag = InputAnswer
+                    InputAnswer = Nothing
+                    F.BeginInvoke(New MethodInvoker(Sub()
+                                                        F.Controls.OfType(Of TextBox).First.Text = F.Tag
+                                                        F.DialogResult = DialogResult.OK
+                                                    End Sub))
                 End If
             Next
         Catch ex As InvalidOperationException
@@ -52,6 +72,13 @@ Public Module UI
     Public Sub ClickLink(ByVal Target As LinkLabel)
         Raise(Target, "OnLinkClicked", New LinkLabelLinkClickedEventArgs(Target.Links(0)))
     End Sub
+
+    ''' <summary>
+    ''' A form's own (private) field.
+    ''' </summary>
+    Public Function Field(ByVal Target As Object, ByVal Name As String) As Object
+        Return Target.GetType.GetField(Name, Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).GetValue(Target)
+    End Function
 
     Public Function OpenForm(Of T As Form)() As T
         Return Application.OpenForms.OfType(Of T).Last()
