@@ -91,8 +91,9 @@ Public Class UCRichText
         'get line width
         Dim y1 As Point
         Dim y2 As Point
-        y1 = txtContent.GetPositionFromCharIndex(txtContent.GetFirstCharIndexFromLine(2))
-        y2 = txtContent.GetPositionFromCharIndex(txtContent.GetFirstCharIndexFromLine(1))
+        ' A missing line (index -1) gives Point.Empty, as on Windows; Mono's call throws on it.
+        y1 = If(txtContent.GetFirstCharIndexFromLine(2) < 0, Point.Empty, txtContent.GetPositionFromCharIndex(txtContent.GetFirstCharIndexFromLine(2)))
+        y2 = If(txtContent.GetFirstCharIndexFromLine(1) < 0, Point.Empty, txtContent.GetPositionFromCharIndex(txtContent.GetFirstCharIndexFromLine(1)))
         Dim LineWidth As Single = Math.Abs(y1.Y - y2.Y)
         If LineWidth <= 0 Then Exit Sub 'biar tdk bisa pembagian dgn 0
 
