@@ -85,8 +85,6 @@ Public Class UCRichText
 
     Private Sub DrawRichTextBoxLineNumbers(ByRef g As Graphics)
         If txtContent.Rtf.Length <= 131 Then Exit Sub
-        ' Below three lines the index of line 2 is -1, which Mono's GetPositionFromCharIndex throws on.
-        If txtContent.GetFirstCharIndexFromLine(2) < 0 Then Exit Sub
 
         'get line width
         Dim y1 As Point
