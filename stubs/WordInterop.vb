@@ -132,6 +132,9 @@ Namespace Microsoft.Office.Interop.Word
         ''' </summary>
         Public Sub InsertFile(ByVal FileName As String)
             Dim Content As String = IO.File.ReadAllText(FileName)
+            ' Mono's RichTextBox writes a character past Latin-1 as \' with three or four hex
+            ' digits, which RTF readers take as one byte: read it as the character it stands for.
+            Content = System.Text.RegularExpressions.Regex.Replace(Content, "\\'([0-9a-fA-F]{3,4})", Function(m) "\u" & Convert.ToInt32(m.Groups(1).Value, 16) & "?")
             SelectRange()
             If Content.StartsWith("{\rtf") AndAlso Box.SelectionLength = Box.TextLength Then
                 Box.Rtf = Content
