@@ -162,6 +162,11 @@ Public Class AlquranTests
         Assert.False(F.DGV.Columns(2).Visible)
         Columns.Close()
 
+        F.DGV.Focus()
+        F.CopyToolStripMenuItem.PerformClick()
+        Pump(300)
+        Assert.Contains("Al-Fatihah", Clipboard.GetText())
+
         F.ExportToolStripMenuItem.PerformClick()
         Click(OpenForm(Of FormExports)().btOK)
         Dim Sheet As DataGridView = Application.OpenForms.Cast(Of Form).Last(Function(w) w.Text = "Sheet").Controls(0)
@@ -183,5 +188,19 @@ Public Class AlquranTests
         Pump(500)
         Assert.Contains(Messages, Function(m) m.StartsWith("Print preview"))
         Assert.True(Field(Print, "CurrentPageIndex") > 0)
+    End Sub
+
+    <Fact>
+    Public Sub SaveToImageWritesTheShownAyat()
+        Dim F As FormAlquranList = OpenAlquran()
+        Dim FilePath As String = Path.Combine(Path.GetTempPath(), "surah-image-test.bmp")
+        File.Delete(FilePath)
+        FileAnswer = FilePath
+        F.SaveToImageToolStripMenuItem.PerformClick()
+        Pump(300)
+        Using Saved As Image = Image.FromFile(FilePath)
+            Assert.Equal(New Size(101, 20), Saved.Size)
+        End Using
+        Assert.Contains("Data telah disimpan ke : " & FilePath, Messages)
     End Sub
 End Class

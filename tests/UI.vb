@@ -10,6 +10,10 @@ Public Module UI
     ''' What is typed into the next InputBox, which Mono shows as a plain form with one text box.
     ''' </summary>
     Public InputAnswer As String = Nothing
+    ''' <summary>
+    ''' The file name given to the next file dialog, which is then accepted.
+    ''' </summary>
+    Public FileAnswer As String = Nothing
     Private ReadOnly Closer As New Threading.Timer(AddressOf CloseMessageBoxes, Nothing, 0, 50)
 
     ''' <summary>
@@ -32,6 +36,15 @@ Public Module UI
                     F.BeginInvoke(New MethodInvoker(Sub()
                                                         Application.DoEvents()
                                                         F.Close()
+                                                    End Sub))
+                ElseIf F.GetType.Name = "DialogForm" AndAlso FileAnswer IsNot Nothing AndAlso F.IsHandleCreated AndAlso F.Tag Is Nothing Then
+                    F.Tag = FileAnswer
+                    FileAnswer = Nothing
+                    Dim Dialog As Object = Field(F, "owner")
+                    F.BeginInvoke(New MethodInvoker(Sub()
+                                                        Dim Flags = Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance
+                                                        GetType(FileDialog).GetField("fileNameComboBox", Flags).GetValue(Dialog).Text = F.Tag
+                                                        GetType(FileDialog).GetField("openSaveButton", Flags).GetValue(Dialog).PerformClick()
                                                     End Sub))
                 ElseIf F.GetType Is GetType(Form) AndAlso F.Modal AndAlso InputAnswer IsNot Nothing AndAlso F.IsHandleCreated AndAlso F.Tag Is Nothing Then
                     F.Tag = InputAnswer

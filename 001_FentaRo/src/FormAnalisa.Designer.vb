@@ -340,6 +340,7 @@ Partial Class FormAnalisa
         Me.DGV.Name = "DGV"
         Me.DGV.ReadOnly = True
         Me.DGV.RowHeadersVisible = False
+        Me.DGV.ContextMenuStrip = Me.cmsDGV
         Me.DGV.RowTemplate.ContextMenuStrip = Me.cmsDGV
         Me.DGV.SelectionMode = System.Windows.Forms.DataGridViewSelectionMode.FullRowSelect
         Me.DGV.Size = New System.Drawing.Size(235, 345)

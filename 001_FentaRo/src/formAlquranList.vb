@@ -1301,8 +1301,9 @@ Public Class FormAlquranList
     End Sub
 
     Private Sub CopyToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles CopyToolStripMenuItem.Click
-        ' SendKeys sends the copy shortcut to whichever control has focus.
-        SendKeys.Send("^C")
+        ' The selected rows go to the clipboard as the grid's own Ctrl+C puts them, which Mono's
+        ' grid does not handle.
+        Clipboard.SetDataObject(DGV.GetClipboardContent())
     End Sub
     Private Sub btZoomIn_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles btZoomIn.Click
         Zoom(EZoomType.ZoomIn)
