@@ -188,6 +188,7 @@ Public Class AlquranTests
         Pump(500)
         Assert.Contains(Messages, Function(m) m.StartsWith("Print preview"))
         Assert.True(Field(Print, "CurrentPageIndex") > 0)
+        Assert.Equal({50, 100, 100, 50, 50}, DirectCast(Field(Print, "aListColumnWidth"), ArrayList).Cast(Of Integer))
     End Sub
 
     <Fact>

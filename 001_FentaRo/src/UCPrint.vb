@@ -162,6 +162,16 @@ Public Class UCPrint
         FormatHeader.LineAlignment = StringAlignment.Center
     End Sub
 
+    Private ReadOnly Property PrintableArea() As RectangleF
+        Get
+            ' Mono leaves PrintableArea empty, so there the whole paper stands for it.
+            With PrintDocument1.DefaultPageSettings
+                If .PrintableArea.IsEmpty Then Return New RectangleF(0, 0, .PaperSize.Width, .PaperSize.Height)
+                Return .PrintableArea
+            End With
+        End Get
+    End Property
+
     ''' <summary>
     ''' PrintableArea does not rotate with Landscape, so in landscape its height is the usable
     ''' width. For example, a printable width of 800 with margins of 50 and 50 leaves 700, and a
@@ -170,9 +180,9 @@ Public Class UCPrint
     Private Sub EnumerateColumnWidth()
         Dim MaxWidth As Single = 0
         If PrintDocument1.DefaultPageSettings.Landscape Then
-            MaxWidth = PrintDocument1.DefaultPageSettings.PrintableArea.Size.Height - (Me.MarginLeft + Me.MarginRight)
+            MaxWidth = PrintableArea.Size.Height - (Me.MarginLeft + Me.MarginRight)
         Else
-            MaxWidth = PrintDocument1.DefaultPageSettings.PrintableArea.Size.Width - (Me.MarginLeft + Me.MarginRight)
+            MaxWidth = PrintableArea.Size.Width - (Me.MarginLeft + Me.MarginRight)
         End If
 
         'Mengatur lebar kolom pada kertas Printer
@@ -278,11 +288,11 @@ Public Class UCPrint
         ' In landscape the printable area is read with its sides swapped, for the same reason as
         ' in EnumerateColumnWidth.
         If PrintDocument1.DefaultPageSettings.Landscape Then
-            PositionMarginRight = PrintDocument1.DefaultPageSettings.PrintableArea.Bottom - Me.MarginRight
-            PositionMarginBottom = PrintDocument1.DefaultPageSettings.PrintableArea.Right - Me.MarginBottom
+            PositionMarginRight = PrintableArea.Bottom - Me.MarginRight
+            PositionMarginBottom = PrintableArea.Right - Me.MarginBottom
         Else
-            PositionMarginRight = PrintDocument1.DefaultPageSettings.PrintableArea.Right - Me.MarginRight
-            PositionMarginBottom = PrintDocument1.DefaultPageSettings.PrintableArea.Bottom - Me.MarginBottom
+            PositionMarginRight = PrintableArea.Right - Me.MarginRight
+            PositionMarginBottom = PrintableArea.Bottom - Me.MarginBottom
         End If
 
 
