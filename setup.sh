@@ -17,8 +17,11 @@ if ! mariadb-admin ping >/dev/null 2>&1; then
   (mariadbd --user=mysql --sql-mode=MSSQL >/tmp/fentaro-mariadb.log 2>&1 &)
   for i in $(seq 60); do mariadb-admin ping >/dev/null 2>&1 && break; sleep 1; done
 fi
+# The program's database, and the tests' own copy of it.
 mariadb < 001_FentaRo/src/fentaro.sql
-mariadb -e "CREATE USER IF NOT EXISTS fentaro@localhost IDENTIFIED BY 'fentaro'; GRANT ALL ON fentaro.* TO fentaro@localhost;"
+sed 's/\bfentaro\b/fentaro_test/g' 001_FentaRo/src/fentaro.sql | mariadb
+mariadb -e "CREATE USER IF NOT EXISTS fentaro@localhost IDENTIFIED BY 'fentaro';
+  GRANT ALL ON fentaro.* TO fentaro@localhost; GRANT ALL ON fentaro_test.* TO fentaro@localhost;"
 
 # CUPS with cups-pdf's queue as the default printer: Mono's printing needs one.
 if ! lpstat -r 2>/dev/null | grep -q "is running"; then

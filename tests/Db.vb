@@ -11,9 +11,20 @@ Public Module Db
 
     ''' <summary>
     ''' Empties every table and points CConnection at the database, as FormMain.SetConnection does.
+    ''' The tests' Application.cfg names the database fentaro_test, so the program's own rows stay.
     ''' </summary>
     Public Sub Reset()
         Dim Config As Hashtable = FentaRo.CApplication.GetApplicationConfigHT("Application.cfg")
+        If Config("DatabaseName") <> "fentaro_test" Then
+            Dim Table As New DataTable
+            Table.Columns.Add("ConfigName")
+            Table.Columns.Add("ConfigValue")
+            For Each Name As String In {"ServerType", "ServerName", "DatabaseName", "UserName", "Password"}
+                Table.Rows.Add(Name, IIf(Name = "DatabaseName", "fentaro_test", Config(Name)))
+            Next
+            FentaRo.CApplication.SaveApplicationConfig("Application.cfg", Table)
+            Config = FentaRo.CApplication.GetApplicationConfigHT("Application.cfg")
+        End If
         FentaRo.CConnection.SetConnectionString(FentaRo.CConnection.GetServerTypeEnum(Config("ServerType")), Config("ServerName"),
             Config("DatabaseName"), Config("UserName"), Config("Password"), True)
         For Each Table As String In Tables

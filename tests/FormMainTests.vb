@@ -18,7 +18,7 @@ Public Class FormMainTests
         Main.Show()
         Pump()
         Assert.Equal(CConnection.EServerType.MySQL, CConnection.ServerType)
-        Assert.Equal("fentaro", CConnection.DatabaseName)
+        Assert.Equal("fentaro_test", CConnection.DatabaseName)
         Assert.Empty(Messages)
         Assert.Equal({"Al Qur'an", "Hadist", "Artikel Islam", "Kumpulan Motivasi", "Dongeng Anak", "Bible", "Archieve", "Tentang Pembuat"},
                      {Main.llbMenuAlquran, Main.llbMenuHadist, Main.llbArtikelIslam, Main.llbKumpulanMotivasi, Main.llbKumpulanDongengAnak,
