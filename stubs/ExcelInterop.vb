@@ -17,8 +17,7 @@ Namespace Microsoft.Office.Interop.Excel
     Public Class Application
         Public DisplayAlerts As Boolean
         Public ReadOnly Workbooks As Workbooks
-        Private Window As Form
-        Private LastSheet As Worksheet
+        Friend ReadOnly Window As New StandInWindow("Sheet")
 
         Public Sub New()
             Workbooks = New Workbooks(Me)
@@ -26,28 +25,15 @@ Namespace Microsoft.Office.Interop.Excel
 
         Public Property Visible() As Boolean
             Get
-                Return Window IsNot Nothing AndAlso Window.Visible
+                Return Window.Visible
             End Get
             Set(ByVal value As Boolean)
-                If value AndAlso Window Is Nothing Then
-                    Window = New Form With {.Text = "Sheet", .Size = New Size(640, 480)}
-                    If LastSheet IsNot Nothing Then ShowSheet(LastSheet)
-                End If
-                If Window IsNot Nothing Then Window.Visible = value
+                Window.Visible = value
             End Set
         End Property
 
-        Friend Sub ShowSheet(ByVal Sheet As Worksheet)
-            LastSheet = Sheet
-            If Window Is Nothing Then Exit Sub
-            Window.Controls.Clear()
-            Sheet.Grid.Dock = DockStyle.Fill
-            Window.Controls.Add(Sheet.Grid)
-        End Sub
-
         Public Sub Quit()
-            If Window IsNot Nothing Then Window.Close()
-            Window = Nothing
+            Window.Close()
         End Sub
     End Class
 
@@ -80,7 +66,7 @@ Namespace Microsoft.Office.Interop.Excel
 
         Public Function Add() As Worksheet
             Add = New Worksheet
-            Owner.ShowSheet(Add)
+            Owner.Window.Show(Add.Grid)
         End Function
     End Class
 

@@ -15,8 +15,7 @@ Namespace Microsoft.Office.Interop.Word
     Public Class Application
         Public DisplayAlerts As WdAlertLevel
         Public ReadOnly Documents As Documents
-        Private Window As Form
-        Private LastDocument As Document
+        Friend ReadOnly Window As New StandInWindow("Document")
 
         Public Sub New()
             Documents = New Documents(Me)
@@ -24,32 +23,19 @@ Namespace Microsoft.Office.Interop.Word
 
         Public Property Visible() As Boolean
             Get
-                Return Window IsNot Nothing AndAlso Window.Visible
+                Return Window.Visible
             End Get
             Set(ByVal value As Boolean)
-                If value AndAlso Window Is Nothing Then
-                    Window = New Form With {.Text = "Document", .Size = New Size(640, 480)}
-                    If LastDocument IsNot Nothing Then ShowDocument(LastDocument)
-                End If
-                If Window IsNot Nothing Then Window.Visible = value
+                Window.Visible = value
             End Set
         End Property
 
-        Friend Sub ShowDocument(ByVal Document As Document)
-            LastDocument = Document
-            If Window Is Nothing Then Exit Sub
-            Window.Controls.Clear()
-            Document.Box.Dock = DockStyle.Fill
-            Window.Controls.Add(Document.Box)
-        End Sub
-
         Public Sub Activate()
-            If Window IsNot Nothing Then Window.Activate()
+            Window.Activate()
         End Sub
 
         Public Sub Quit()
-            If Window IsNot Nothing Then Window.Close()
-            Window = Nothing
+            Window.Close()
         End Sub
     End Class
 
@@ -66,7 +52,7 @@ Namespace Microsoft.Office.Interop.Word
 
         Public Function Add() As Document
             Add = New Document
-            Owner.ShowDocument(Add)
+            Owner.Window.Show(Add.Box)
         End Function
 
         Public Function Open(ByVal FileName As Object) As Document
