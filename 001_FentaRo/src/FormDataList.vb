@@ -449,19 +449,19 @@ Public Class FormDataList
 
     End Sub
     ''' <summary>
-    ''' Used as the callback for FormResultSearchText. The argument is matched against the content
-    ''' table's own ID column, not the chapter ID.
+    ''' Used as the callback for FormResultSearchText. The argument is the chapter ID that the link
+    ''' marker carries, so the chapter's content row is returned.
     ''' </summary>
     Private Function GetData(ByVal DataBabID As Integer) As Object
         Dim Command1 As String = Nothing
         If FormType = EFormType.Hadist Then
-            Command1 = "SELECT IsiHadist FROM HadistIsi WHERE IDHadistIsi=" & DataBabID
+            Command1 = "SELECT IsiHadist FROM HadistIsi WHERE IDHadistBab=" & DataBabID
         ElseIf FormType = EFormType.Artikel Then
-            Command1 = "SELECT IsiArtikel FROM ArtikelIsi WHERE IDArtikelIsi=" & DataBabID
+            Command1 = "SELECT IsiArtikel FROM ArtikelIsi WHERE IDArtikelBab=" & DataBabID
         ElseIf FormType = EFormType.Motivasi Then
-            Command1 = "SELECT IsiMotivasi FROM MotivasiIsi WHERE IDMotivasiIsi=" & DataBabID
+            Command1 = "SELECT IsiMotivasi FROM MotivasiIsi WHERE IDMotivasiBab=" & DataBabID
         ElseIf FormType = EFormType.DongengAnak Then
-            Command1 = "SELECT IsiDongengAnak FROM DongengAnakIsi WHERE IDDongengAnakIsi=" & DataBabID
+            Command1 = "SELECT IsiDongengAnak FROM DongengAnakIsi WHERE IDDongengAnakBab=" & DataBabID
         End If
 
         Return CCommand.ExecScalar(Command1, "")
