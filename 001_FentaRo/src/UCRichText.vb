@@ -287,11 +287,12 @@ Public Class UCRichText
     End Sub
 
     Private Sub CopyToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles CopyToolStripMenuItem.Click
-        SendKeys.Send("^C")
+        ' SendKeys reaches only the active window, which Mono does not know without a window manager.
+        txtContent.Copy()
     End Sub
 
     Private Sub PasteToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles PasteToolStripMenuItem.Click
-        SendKeys.Send("^V")
+        txtContent.Paste()
     End Sub
 
     Private Sub ExportToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ExportToolStripMenuItem.Click
