@@ -65,12 +65,6 @@ Public Class FormResultSearchText
             MsgBox(ex.Message, MsgBoxStyle.Critical)
         End Try
 
-        ' Highlighting runs after the content is set, because it colours the text already in the
-        ' box.
-        If IsAutoHightLight Then
-            Call HighLightText()
-        End If
-
         'Init label
         lbJumlahHeader.Text = "Jumlah " & HeaderTitle
         lbJumlahHasilPencarian.Text = "Jumlah " & DataTitle
@@ -267,6 +261,11 @@ Public Class FormResultSearchText
     End Sub
 
     Private Sub FormResultSearchText_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.Load
+        ' Highlighting runs here, once the box has its window: it colours the text already in the
+        ' box, and Mono drops colours given before the window is made.
+        If IsAutoHightLight Then
+            Call HighLightText()
+        End If
         Me.IsFormAlreadyLoad = True
     End Sub
 
