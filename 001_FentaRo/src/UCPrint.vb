@@ -776,7 +776,7 @@ Public Class UCPrint
         End If
 
         If CurrentPageIndex > PageCount Then
-            g.Dispose()
+            ' g is the print controller's, which still ends the page on it (on Mono, in the same PDF).
             e.Cancel = True
             Exit Sub
         End If
