@@ -42,10 +42,6 @@ Public Class FormDataListTests
         Return Host.Controls.Cast(Of Control).Select(Function(C) Panel(C)).FirstOrDefault(Function(C) C IsNot Nothing)
     End Function
 
-    Private Function Peek(ByVal Target As Object, ByVal Name As String) As Object
-        Return Target.GetType.GetField(Name, BindingFlags.NonPublic Or BindingFlags.Instance).GetValue(Target)
-    End Function
-
     ''' <summary>
     ''' Runs Action while a timer hands each modal form it opens (an InputBox, a dialog) to Reply,
     ''' which answers it as a user would.
@@ -87,12 +83,11 @@ Public Class FormDataListTests
     ''' Answering while UI's closer is held: it would cancel a question, or close a dialog unread.
     ''' </summary>
     Private Sub Holding(ByVal Reply As Action(Of Form), ByVal Action As Action)
-        Dim Closer As Threading.Timer = GetType(UI).GetField("Closer", BindingFlags.NonPublic Or BindingFlags.Static).GetValue(Nothing)
-        Closer.Change(Threading.Timeout.Infinite, Threading.Timeout.Infinite)
+        ClosingDialogs = False
         Try
             Answering(Reply, Action)
         Finally
-            Closer.Change(0, 50)
+            ClosingDialogs = True
         End Try
     End Sub
 
@@ -101,7 +96,7 @@ Public Class FormDataListTests
     ''' </summary>
     Private Sub SayingYes(ByVal Action As Action)
         Holding(Sub(F)
-                    Messages.Add(Peek(F, "msgbox_text"))
+                    Messages.Add(Field(F, "msgbox_text"))
                     OK(F)
                 End Sub, Action)
     End Sub
@@ -313,7 +308,7 @@ Public Class FormDataListTests
         Dim Pages As Array = Nothing
         Holding(Sub(Dialog)
                     Pump(500)
-                    Pages = Peek(CType(Dialog, PrintPreviewDialog).PrintPreviewControl, "page_infos")
+                    Pages = Field(CType(Dialog, PrintPreviewDialog).PrintPreviewControl, "page_infos")
                     Dialog.Close()
                 End Sub, Sub() Click(CType(Menu.pnPrint.Controls(0), UCPrint).btPrintPreview))
         Assert.Single(Pages)

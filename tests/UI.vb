@@ -14,12 +14,17 @@ Public Module UI
     ''' The file name given to the next file dialog, which is then accepted.
     ''' </summary>
     Public FileAnswer As String = Nothing
+    ''' <summary>
+    ''' False while a test answers the message boxes and dialogs itself.
+    ''' </summary>
+    Public ClosingDialogs As Boolean = True
     Private ReadOnly Closer As New Threading.Timer(AddressOf CloseMessageBoxes, Nothing, 0, 50)
 
     ''' <summary>
     ''' Mono's message box is a form of its own whose text is in a private field.
     ''' </summary>
     Private Sub CloseMessageBoxes(ByVal State As Object)
+        If Not ClosingDialogs Then Exit Sub
         Try
             For Each F As Form In Application.OpenForms.Cast(Of Form).ToList()
                 If F.GetType.Name = "MessageBoxForm" AndAlso F.IsHandleCreated AndAlso F.Tag Is Nothing Then
