@@ -532,9 +532,9 @@ Public Class FormAnalisa
             Dim RowCount As Integer = dtSuratAsli.Rows.Count
             Dim NewLine As String = vbLf
             For iRow As Integer = 0 To RowCount - 1
-                ' Each verse is followed by " (" and its verse number, one verse per line.
+                ' Each verse is followed by its verse number in brackets, one verse per line.
                 sbSuratAsli.Append(dtSuratAsli.Rows(iRow).Item(0) & " (" & _
-                       dtSuratAsli.Rows(iRow).Item(1) & NewLine)
+                       dtSuratAsli.Rows(iRow).Item(1) & ")" & NewLine)
             Next
 
         Catch ex As Exception
@@ -809,9 +809,9 @@ Public Class FormAnalisa
     End Sub
 
     Private Sub CopyToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles CopyToolStripMenuItem.Click
-        ' Sends Ctrl+C to whichever control has focus, so it copies grid rows only while the grid
-        ' is focused.
-        SendKeys.Send("^C")
+        ' The selected rows go to the clipboard as the grid's own Ctrl+C puts them, which Mono's
+        ' grid does not handle.
+        Clipboard.SetDataObject(DGV.GetClipboardContent())
     End Sub
     Private Sub DGV_SelectionChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles DGV.SelectionChanged
         If IsFormAlreadyLoad = False Then
