@@ -372,7 +372,7 @@ Public Class CUIController
         If IsMatchWholeWord = False Then
             SearchLoc = rtb.Find(sFindString, 0, RichTextBoxFinds.None) 'Cari karakter dalam seluruh bagian teks
         Else
-            SearchLoc = rtb.Find(sFindString, 0, RichTextBoxFinds.WholeWord) 'Cari karakter dalam seluruh bagian teks
+            SearchLoc = FindWholeWord(rtb, sFindString, 0) 'Cari karakter dalam seluruh bagian teks
         End If
 
         ' Find returns -1 once no match is left, which ends the loop; 0 is a hit at the very start
@@ -404,7 +404,7 @@ Public Class CUIController
                 ' "aaaa" is found at 0 and 2 only.
                 SearchLoc = rtb.Find(sFindString, SearchLoc + SearchChars, RichTextBoxFinds.None)
             Else
-                SearchLoc = rtb.Find(sFindString, SearchLoc + SearchChars, RichTextBoxFinds.WholeWord)
+                SearchLoc = FindWholeWord(rtb, sFindString, SearchLoc + SearchChars)
             End If
 
             ' DoEvents keeps the window responsive and gives other handlers a chance to set
@@ -424,6 +424,20 @@ Public Class CUIController
         ' reach the user.
         If Not IsStopLooping Then MsgBox(ex.Message, MsgBoxStyle.Critical)
     End Try
+    End Function
+
+    ''' <summary>
+    ''' Find with WholeWord as RichEdit has it, where a comma or full stop also ends a word. Mono's
+    ''' RichTextBox ends a word only at a space or bracket, so "Allah," was not found as "allah".
+    ''' </summary>
+    Private Shared Function FindWholeWord(ByVal rtb As RichTextBox, ByVal sFindString As String, ByVal Start As Integer) As Integer
+        Dim Text As String = rtb.Text
+        Dim IsWordEnd As Func(Of Integer, Boolean) = Function(i) i < 0 OrElse i >= Text.Length OrElse Not Char.IsLetterOrDigit(Text(i))
+        Dim SearchLoc As Integer = rtb.Find(sFindString, Start, RichTextBoxFinds.None)
+        Do While SearchLoc >= 0 AndAlso Not (IsWordEnd(SearchLoc - 1) AndAlso IsWordEnd(SearchLoc + sFindString.Length))
+            SearchLoc = rtb.Find(sFindString, SearchLoc + 1, RichTextBoxFinds.None)
+        Loop
+        Return SearchLoc
     End Function
 
     Public Shared Sub SendCtrlF1()
