@@ -69,17 +69,6 @@ Public Class FormDataListTests
     End Sub
 
     ''' <summary>
-    ''' Types the text into Mono's InputBox, a plain form with one text box.
-    ''' </summary>
-    Private Function Typing(ByVal Text As String) As Action(Of Form)
-        Return Sub(F)
-                   If F.GetType IsNot GetType(Form) Then Exit Sub
-                   F.Controls.OfType(Of TextBox).First.Text = Text
-                   OK(F)
-               End Sub
-    End Function
-
-    ''' <summary>
     ''' Answering while UI's closer is held: it would cancel a question, or close a dialog unread.
     ''' </summary>
     Private Sub Holding(ByVal Reply As Action(Of Form), ByVal Action As Action)
@@ -197,7 +186,9 @@ Public Class FormDataListTests
     Public Sub FindTextListsTheFoundChaptersUnderTheirHeadersAndEachLinkOpensItsOwnTextWithTheWordMarked()
         Insert("Hadist")
         Dim F As FormDataList = Open()
-        Answering(Typing("niat"), Sub() Click(F.btFindText))
+        InputAnswer = "niat"
+        Click(F.btFindText)
+        Pump(300)
         Dim Result As FormResultSearchText = OpenForm(Of FormResultSearchText)()
         Assert.Equal("Hasil pencarian untuk kata : niat", Result.Text)
         Assert.Equal({"2", "2"}, {Result.txtJumlahHeader.Text, Result.txtJumlahHasilPencarian.Text})
@@ -221,7 +212,9 @@ Public Class FormDataListTests
         Insert("Hadist")
         Dim F As FormDataList = Open()
         Raise(F.TV, "OnNodeMouseClick", New TreeNodeMouseClickEventArgs(F.TV.Nodes(0).Nodes(0), MouseButtons.Right, 1, 0, 0))
-        Answering(Typing("niat"), Sub() F.FindTextToolStripMenuItem.PerformClick())
+        InputAnswer = "niat"
+        F.FindTextToolStripMenuItem.PerformClick()
+        Pump(300)
         F.cmsTV.Close()
         Dim Result As FormResultSearchText = OpenForm(Of FormResultSearchText)()
         Assert.Equal({"0", "1", "2"}, {Result.txtJumlahHeader.Text, Result.txtJumlahHasilPencarian.Text, Result.txtJumlahKata.Text})
@@ -248,13 +241,17 @@ Public Class FormDataListTests
         SayingYes(Sub() Click(F.btSave))
         Assert.Equal(1L, Db.Scalar("SELECT COUNT(*) FROM " & P & "Isi WHERE ID" & P & "Bab = 12"))
 
-        Answering(Typing("niat"), Sub() Click(F.btFindText))
+        InputAnswer = "niat"
+        Click(F.btFindText)
+        Pump(300)
         Click(Panel(OpenForm(Of FormResultSearchText)()).txtContent.Controls.OfType(Of LinkLabel).First(Function(L) L.Text = "Niat"))
         Assert.Equal(NiatText, OpenForm(Of FormShowText)()._UC.txtContent.Text.Trim)
         CloseAll()
         F = Open(Button)
         Raise(F.TV, "OnNodeMouseClick", New TreeNodeMouseClickEventArgs(F.TV.Nodes(1).Nodes(0), MouseButtons.Right, 1, 0, 0))
-        Answering(Typing("niat"), Sub() F.FindTextToolStripMenuItem.PerformClick())
+        InputAnswer = "niat"
+        F.FindTextToolStripMenuItem.PerformClick()
+        Pump(300)
         F.cmsTV.Close()
         Assert.StartsWith("Sabar itu cahaya", Panel(OpenForm(Of FormResultSearchText)()).txtContent.Text.Trim)
     End Sub
@@ -263,7 +260,9 @@ Public Class FormDataListTests
     Public Sub PanelFindMarksEveryMatchAndSaysHowMany()
         Insert("Hadist")
         Dim Text As UCRichText = Panel(Open())
-        Answering(Typing("niat"), Sub() Text.FindToolStripMenuItem.PerformClick())
+        InputAnswer = "niat"
+        Text.FindToolStripMenuItem.PerformClick()
+        Pump(300)
         Assert.Equal({"Ditemukan 2 kata yang cocok"}, Messages)
         Assert.Equal({Color.Red, Color.Red}, Marked(Text.txtContent, "niat"))
         Assert.NotEqual(Color.Red, Marked(Text.txtContent, "hati")(0))
