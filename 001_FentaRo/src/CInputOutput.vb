@@ -31,7 +31,9 @@ Public Class CInputOutput
         Return Split(StrCollection(StrCollection.Length - 1), ".")(0)
     End Function
     Public Shared Sub RunURL(ByVal URL As String)
-        Process.Start(URL)
+        ' Mono's Process.Start finds xdg-open but does not run it, so there it is called by name with a
+        ' "/" path.
+        If IO.Path.DirectorySeparatorChar = "/" Then Process.Start("xdg-open", """" & URL.Replace("\", "/") & """") Else Process.Start(URL)
     End Sub
     Public Shared Sub DeleteFiles(ByVal DirectoryPath As String, ByVal ContainsFileText As String)
         Dim FilesArray As Array = System.IO.Directory.GetFiles(DirectoryPath)

@@ -47,8 +47,7 @@ Public Class FormArchieveList
         Dim idx As Integer = DGV.SelectedRows(0).Index
         Dim FileName As String = DGV.Rows(idx).Cells(2).Value
         Dim FullFileName As String = CInputOutput.GetApplicationDirectoryPath() + "Archieve\" + FileName
-        ' Mono's Process.Start finds xdg-open but does not run it, so it is called by name with a "/" path.
-        If IO.Path.DirectorySeparatorChar = "/" Then Process.Start("xdg-open", """" & FullFileName.Replace("\", "/") & """") Else CInputOutput.RunURL(FullFileName)
+        CInputOutput.RunURL(FullFileName)
     End Sub
 
     Private Sub btOpen_Click(sender As Object, e As System.EventArgs) Handles btOpen.Click
