@@ -78,6 +78,19 @@ Public Class AlquranTests
     End Sub
 
     <Fact>
+    Public Sub MsWordViewShowsTheSurahChosenWhileItWasHidden()
+        Exec("INSERT INTO SuratIsi VALUES (103,1,'{\rtf1\ansi\deff0{\fonttbl{\f0 Times New Roman;}}\pard\qr\f0\fs28 asr teks (1)\par')")
+        Exec("INSERT INTO SuratTerjemah (IDTypeTerjemah,IDSurat,Ayat,IsiTerjemah) VALUES (1,103,1,?p0)", CApplication.RTFHeaderStandard1 & "terjemah asr 1\par}")
+        Dim F As FormAlquranList = OpenAlquran()
+        F.cbbTampilanSurat.SelectedIndex = 1
+        F.cbbTampilanSurat.SelectedIndex = 2
+        F.DGV.CurrentCell = F.DGV.Rows(2).Cells(0)
+        F.cbbTampilanSurat.SelectedIndex = 1
+        Assert.Contains("asr teks (1)", DirectCast(Field(F, "WordControl"), WinWordControl.WinWordControl).document.Range.Text)
+        Assert.Contains("terjemah asr 1", DirectCast(Field(F, "_UCTerjemah"), UCRichText).txtContent.Text)
+    End Sub
+
+    <Fact>
     Public Sub TranslationPaneFollowsBahasaWithFootnotesAndItsLinksOpenTheirTexts()
         Dim F As FormAlquranList = OpenAlquran()
         Dim Terjemah As Func(Of String) = Function() DirectCast(Field(F, "_UCTerjemah"), UCRichText).txtContent.Text

@@ -670,12 +670,10 @@ Public Class FormAlquranList
                 _UCSuratArabic = Nothing
             End If
 
-            ' A hidden Word control left from an earlier render is only shown again. Returning
-            ' here also skips the document reload and the Load_Terjemah call at the end, so Word
-            ' keeps whatever text it last had.
+            ' A hidden Word control left from an earlier render is shown again; the chosen range
+            ' is loaded into its document below.
             If Not WordControl Is Nothing AndAlso WordControl.Visible = False Then
                 WordControl.Visible = True
-                Exit Sub
             End If
 
             Dim sb As New System.Text.StringBuilder
@@ -756,7 +754,7 @@ Public Class FormAlquranList
                 MsgBox(ex.Message, MsgBoxStyle.Critical)
             End Try
         End If
-        ' Every path except the early Word return refreshes the translation for the same range.
+        ' Every path that gets here refreshes the translation for the same range.
         ' SelectedIndex + 1 is used as the IDTypeTerjemah.
         Load_Terjemah(cbbTypeTerjemah.SelectedIndex + 1, NomorSurat, AyatStart, AyatEnd)
     End Sub
