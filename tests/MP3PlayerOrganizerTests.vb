@@ -68,6 +68,23 @@ Public Class MP3PlayerOrganizerTests
     End Sub
 
     <Fact>
+    Public Sub RowsTypedIntoTheNewRowAreSavedWithTheirSplitNumbersAndPaths()
+        Dim Form As New Form1
+        Form.Show()
+        For Each Surah As String In {"2", "36", "114"}
+            Form.DGV.CurrentCell = Form.DGV.Rows(0).Cells(0)
+            Form.DGV.CurrentCell = Form.DGV.Rows(Form.DGV.NewRowIndex).Cells(0)
+            Form.DGV.BeginEdit(True)
+            Form.DGV.EditingControl.Text = Surah
+            Form.DGV.EndEdit()
+        Next
+        Click(Form.btSave)
+        Dim Saved As New DataTable
+        Saved.ReadXml(Path.Combine(Directory.GetCurrentDirectory(), "PlayListData.xml"))
+        Assert.Equal({"2 1 \MP3 Files\2_1", "36 1 \MP3 Files\36_1", "114 1 \MP3 Files\114_1"}, Saved.Rows.Cast(Of DataRow).Select(Function(r) r(0) & " " & r(6) & " " & r(5)))
+    End Sub
+
+    <Fact>
     Public Sub SplitNumbersFillThePathColumnWithOnePathEach()
         Dim Form As Form1 = StartWith(New Object() {})
         Form.DGV.Rows(0).Cells(0).Value = "2"

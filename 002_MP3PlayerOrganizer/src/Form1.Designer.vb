@@ -26,7 +26,7 @@ Partial Class Form1
         Me.Panel2 = New System.Windows.Forms.Panel
         Me.Panel3 = New System.Windows.Forms.Panel
         Me.Panel4 = New System.Windows.Forms.Panel
-        Me.DGV = New System.Windows.Forms.DataGridView
+        Me.DGV = New MP3_Player_Organizer.BoundDataGridView
         Me.btSave = New System.Windows.Forms.Button
         Me.Panel2.SuspendLayout()
         CType(Me.DGV, System.ComponentModel.ISupportInitialize).BeginInit()
