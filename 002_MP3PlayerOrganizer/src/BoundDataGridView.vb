@@ -1,7 +1,7 @@
 ''' <summary>
 ''' Form1's grid, for Mono. Entering a bound grid's new row runs Mono's OnUserAddedRow twice: its
 ''' second AddNew commits the first, still empty row, and the row then typed is lost. Here the new
-''' row stays the grid's own until an edit starts in it, when Form1 adds its table row.
+''' row stays the grid's own until an edit starts in it, when its table row is added.
 ''' </summary>
 Public Class BoundDataGridView
     Inherits DataGridView
@@ -13,6 +13,21 @@ Public Class BoundDataGridView
             ' Mono moves the binding past the last table row, which puts it back on that row and
             ' takes the current cell with it: the new row is made current again.
             CurrentCell = e.Row.Cells(CurrentCell.ColumnIndex)
+        End If
+    End Sub
+
+    ''' <summary>
+    ''' An edit in the new row starts again in a row added to the table, which takes the new
+    ''' row's place.
+    ''' </summary>
+    Protected Overrides Sub OnCellBeginEdit(ByVal e As DataGridViewCellCancelEventArgs)
+        If DataSource Is Nothing OrElse Rows(e.RowIndex).DataBoundItem IsNot Nothing Then
+            MyBase.OnCellBeginEdit(e)
+        Else
+            e.Cancel = True
+            CType(DataSource, DataTable).Rows.Add()
+            CurrentCell = Rows(e.RowIndex).Cells(e.ColumnIndex)
+            BeginEdit(True)
         End If
     End Sub
 

@@ -47,16 +47,6 @@ Public Class Form1
 
     End Sub
 
-    Private Sub DGV_CellBeginEdit(ByVal sender As Object, ByVal e As System.Windows.Forms.DataGridViewCellCancelEventArgs) Handles DGV.CellBeginEdit
-        ' For Mono (see BoundDataGridView): an edit in the grid's new row starts again in a row
-        ' added to the table, which takes the new row's place.
-        If DGV.Rows(e.RowIndex).DataBoundItem IsNot Nothing Then Exit Sub
-        e.Cancel = True
-        CType(DGV.DataSource, DataTable).Rows.Add()
-        DGV.CurrentCell = DGV.Rows(e.RowIndex).Cells(e.ColumnIndex)
-        DGV.BeginEdit(True)
-    End Sub
-
     Private Sub DGV_CellValueChanged(ByVal sender As Object, ByVal e As System.Windows.Forms.DataGridViewCellEventArgs) Handles DGV.CellValueChanged
         ' Typing a chapter number resets its split number to 1. That assignment re-enters this
         ' handler for column 6, which rebuilds the path column.
