@@ -100,8 +100,8 @@ Public Class CStrings
             If IsLetters([String].Substring(X, 1)) Then status = IsUpper([String].Substring(X, 1))
         Next
         If [String].Length = 1 Then Return False
-        ' Only letters from index 1 onward are compared against status.
-        For X As Integer = 1 To [String].Length - 1
+        ' Every letter is compared against status, the first one too.
+        For X As Integer = 0 To [String].Length - 1
             If IsUpper([String].Substring(X, 1)) <> status AndAlso IsLetters([String].Substring(X, 1)) Then Return True
         Next
         Return False
@@ -114,10 +114,9 @@ Public Class CStrings
     ''' </summary>
     Public Shared Function CountTotal([String] As String, Chars As String) As Integer
         Dim Counting As Integer
-        ' Steps by Chars.Length, so only matches starting at multiples of that length are counted,
-        ' ignoring case. "xaab" with "ab" gives 1, "aab" gives 0. Chars must be non-empty because
-        ' its length is the step.
-        For X As Integer = 0 To [String].Length - 1 Step Chars.Length
+        ' Tries a match at every position, ignoring case, so overlapping matches all count:
+        ' "aab" with "ab" gives 1, "aaa" with "aa" gives 2.
+        For X As Integer = 0 To [String].Length - 1
             If X + Chars.Length <= [String].Length AndAlso String.Compare([String].Substring(X, Chars.Length), Chars, True) = 0 Then Counting += 1
         Next
         Return Counting
@@ -194,9 +193,8 @@ Public Class CStrings
     ''' التأكد من أن النص يتكون من احرف فقط.
     ''' </summary>
     Public Shared Function IsLetters([String] As String) As Boolean
-        ' An empty string gives False. Any mix of ASCII letters and digits with at least one
-        ' letter passes, e.g. "a1".
-        Return CStrings.IsAlphaNumberic([String]) AndAlso Not CStrings.IsNumeric([String])
+        ' An empty string gives False. Only ASCII letters pass; a digit anywhere fails, e.g. "a1".
+        Return [String] <> "" AndAlso CStrings.IsAlphaNumberic([String]) AndAlso Not CStrings.HasNumbers([String])
     End Function
 #End Region
 
@@ -208,9 +206,9 @@ Public Class CStrings
     Public Shared Function Initials([String] As String, Capitalize As Boolean, ReturnSeparator As Boolean, Optional Separator As String = " ") As String
         Dim arr As String() = [String].Split(Separator)
         For X As Integer = 0 To arr.Length - 1
-            ' Every piece must be non-empty; doubled or edge separators yield empty pieces and
-            ' Substring(0, 1) throws. "john ronald smith" gives "J. R. S." with the separator
-            ' kept, "J.R.S." without.
+            ' Empty pieces from doubled or edge separators stay empty. "john ronald smith" gives
+            ' "J. R. S." with the separator kept, "J.R.S." without.
+            If arr(X) = "" Then Continue For
             If Capitalize = True Then arr(X) = arr(X).Substring(0, 1).ToUpper() & "." Else arr(X) = arr(X).Substring(0, 1) & "."
         Next
         If ReturnSeparator = True Then Return String.Join(Separator, arr) Else Return String.Join("", arr)
@@ -220,12 +218,13 @@ Public Class CStrings
     ''' </summary>
     Public Shared Function Title([String] As String, Optional Separator As String = " ") As String
         Dim TitleText As String = Nothing
-        ' Text without the separator returns Nothing, not the input.
-        If [String].IndexOf(Separator) > -1 Then
+        ' Empty text returns Nothing; a single word is raised like every other piece.
+        If [String].Length > 0 Then
             Dim arr As String() = [String].Split(Separator)
             For X As Integer = 0 To arr.Length - 1
-                ' Only the first character of each piece is raised; the rest is left as is.
-                If arr(X).Length = 1 Then arr(X) = arr(X).ToUpper() Else arr(X) = arr(X).Substring(0, 1).ToUpper() + arr(X).Substring(1)
+                ' Only the first character of each piece is raised; the rest is left as is. The empty
+                ' pieces of doubled or edge separators stay empty.
+                If arr(X).Length <= 1 Then arr(X) = arr(X).ToUpper() Else arr(X) = arr(X).Substring(0, 1).ToUpper() + arr(X).Substring(1)
             Next
             TitleText = String.Join(Separator, arr)
         End If
@@ -235,11 +234,12 @@ Public Class CStrings
     ''' التأكد من ان النص هو صفة.
     ''' </summary>
     Public Shared Function IsTitle(ByVal [String] As String, Optional Separator As String = " ") As Boolean
-        ' Text without the separator returns True whatever its case.
-        If [String].IndexOf(Separator) > -1 Then
+        ' Empty text returns True; a single word is checked like every other piece, and empty
+        ' pieces are skipped.
+        If [String].Length > 0 Then
             Dim arr As String() = [String].Split(Separator)
             For X As Integer = 0 To arr.Length - 1
-                If AscW(arr(X).Substring(0, 1)) <> AscW(arr(X).Substring(0, 1).ToUpper()) Then Return False
+                If arr(X).Length > 0 AndAlso AscW(arr(X).Substring(0, 1)) <> AscW(arr(X).Substring(0, 1).ToUpper()) Then Return False
             Next
         End If
         Return True
@@ -250,9 +250,10 @@ Public Class CStrings
     ''' </summary>
     Public Shared Function IsEmailAddress([String] As String) As Boolean
         If [String].IndexOf("@") > -1 Then
-            For X As Integer = [String].Length - 1 To 0 Step -1
+            ' Only a dot after the at sign counts, followed by an ending of up to four characters.
+            For X As Integer = [String].Length - 1 To [String].IndexOf("@") + 1 Step -1
                 If [String].Substring(X, 1) = "." Then
-                    If [String].Length - X <= 4 Then Return True
+                    If [String].Length - X <= 5 Then Return True
                 End If
             Next
         End If
@@ -286,24 +287,24 @@ Public Class CStrings
         ' Base score is three points per character. An empty string scores 0.
         Dim Strength As Integer = [String].Length * 3
         Dim IsContains_Uppercases, IsContains_Lowercases As Boolean
-        ' All character checks start at index 1, so the first character never adds a bonus.
-        For X As Integer = 1 To [String].Length - 1
+        ' All character checks start at index 0, so the first character counts too.
+        For X As Integer = 0 To [String].Length - 1
             If AscW([String].Substring(X, 1)) >= 65 AndAlso AscW([String].Substring(X, 1)) <= 92 Then IsContains_Uppercases = True
         Next
-        For X As Integer = 1 To [String].Length - 1
+        For X As Integer = 0 To [String].Length - 1
             If AscW([String].Substring(X, 1)) >= 97 And AscW([String].Substring(X, 1)) <= 122 Then IsContains_Lowercases = True
         Next
         ' Each multiplication is rounded back to Integer. With 10 characters, both cases, a digit
         ' and a symbol: 30, 36, 50.4 to 50, then 75.
         If IsContains_Uppercases And IsContains_Lowercases Then Strength *= 1.2
-        For X As Integer = 1 To [String].Length - 1
+        For X As Integer = 0 To [String].Length - 1
             If AscW([String].Substring(X, 1)) >= 48 And AscW([String].Substring(X, 1)) <= 57 Then
                 ' The digit bonus applies only when a letter was also found.
                 If IsContains_Uppercases Or IsContains_Lowercases Then Strength *= 1.4
                 Exit For
             End If
         Next
-        For X As Integer = 1 To [String].Length - 1
+        For X As Integer = 0 To [String].Length - 1
             ' Symbols are codes up to 47, 58 to 64, and 123 or above.
             If AscW([String].Substring(X, 1)) <= 47 Or AscW([String].Substring(X, 1)) >= 123 Or AscW([String].Substring(X, 1)) >= 58 And AscW([String].Substring(X, 1)) <= 64 Then
                 Strength *= 1.5
@@ -329,7 +330,7 @@ Public Class CStrings
     ''' </summary>
     Public Shared Function CharMid([String] As String, Position As Integer, Start As Integer) As Char
         ' Nothing as a Char is ChrW(0).
-        If Start + Position > [String].Length Then Return Nothing Else Return [String].Substring(Start + Position, 1)
+        If Start + Position >= [String].Length Then Return Nothing Else Return [String].Substring(Start + Position, 1)
     End Function
 #End Region
 
@@ -342,9 +343,8 @@ Public Class CStrings
         For X As Integer = 0 To [String].Length - 1
             sb.Append([String].Substring(X, 1) & Separator)
         Next
-        ' Removes exactly one trailing character, the final Separator when it is one character
-        ' long. Empty text throws here.
-        Return sb.ToString.Substring(0, sb.Length - 1)
+        ' Removes the final Separator. Empty text throws here.
+        Return sb.ToString.Substring(0, sb.Length - Separator.Length)
     End Function
 
     ''' <summary>
@@ -357,7 +357,7 @@ Public Class CStrings
         For X As Integer = 0 To [String].Length - 1 Step Count
             If X + Count <= [String].Length Then sb.Append([String].Substring(X, Count) & Separator) Else sb.Append([String].Substring(X) & Separator)
         Next
-        Return sb.ToString.Substring(0, sb.Length - 1)
+        Return sb.ToString.Substring(0, sb.Length - Separator.Length)
     End Function
     ''' <summary>
     ''' Insert Separator At A Position.
@@ -419,13 +419,16 @@ Public Class CStrings
                     Dim al_Temp As New ArrayList()
                     Dim Holder As String()
                     For Xf As Integer = X To arr.Length - 1
+                        ' A leading quote goes before the closing check, so a single quoted word
+                        ' loses both quotes.
+                        If arr(Xf).StartsWith("""") Then arr(Xf) = arr(Xf).Substring(1)
+                        ' Assigning X makes the outer For resume after the last piece taken: the
+                        ' closing one, or the last piece when no quote closes.
+                        X = Xf
                         If arr(Xf).EndsWith("""") Then
                             al_Temp.Add(arr(Xf).Substring(0, arr(Xf).Length - 1))
-                            ' Assigning X makes the outer For resume after the closing piece.
-                            X = Xf
                             Exit For
                         End If
-                        If arr(Xf).StartsWith("""") Then arr(Xf) = arr(Xf).Substring(1)
                         al_Temp.Add(arr(Xf))
                     Next
                     ReDim Holder(0 To al_Temp.Count - 1)
