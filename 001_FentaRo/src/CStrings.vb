@@ -289,7 +289,7 @@ Public Class CStrings
         Dim IsContains_Uppercases, IsContains_Lowercases As Boolean
         ' All character checks start at index 0, so the first character counts too.
         For X As Integer = 0 To [String].Length - 1
-            If AscW([String].Substring(X, 1)) >= 65 AndAlso AscW([String].Substring(X, 1)) <= 92 Then IsContains_Uppercases = True
+            If AscW([String].Substring(X, 1)) >= 65 AndAlso AscW([String].Substring(X, 1)) <= 90 Then IsContains_Uppercases = True
         Next
         For X As Integer = 0 To [String].Length - 1
             If AscW([String].Substring(X, 1)) >= 97 And AscW([String].Substring(X, 1)) <= 122 Then IsContains_Lowercases = True
@@ -582,10 +582,10 @@ Public Class CStrings
         While StartPos <= Text_1.Length - 1
             If Not IsAlphaNumberic(Text_1(StartPos)) Then RS = True
             If RS = True Then
-                While StartPos + 1 <= Text_1.Length - 1 AndAlso Not IsAlphaNumberic(Text_1(StartPos + 1))
+                While StartPos + 1 <= Text_1.Length - 1 AndAlso Not IsAlphaNumberic(Text_1(StartPos)) AndAlso Not IsAlphaNumberic(Text_1(StartPos + 1))
                     StartPos += 1
                 End While
-                If StartPos + 1 < Text_1.Length - 1 Then
+                If StartPos + 1 <= Text_1.Length - 1 OrElse IsAlphaNumberic(Text_1(StartPos)) Then
                     Temp = Nothing
                     If Not IsAlphaNumberic(Text_1(StartPos)) Then StartPos += 1
                     Temp = Text_1(StartPos)
