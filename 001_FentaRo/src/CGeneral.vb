@@ -79,14 +79,17 @@ Public Class CGeneral
     End Function
 
     ''' <summary>
-    ''' DateDiff counts calendar boundaries crossed, not completed periods, and days are taken
-    ''' modulo 30. From 31 December to 1 January of the next year the result is 1 Tahun 1 Bulan 1
-    ''' Hari.
+    ''' Counts completed years, months and days: from 31 December to 1 January of the next year the
+    ''' result is 0 Tahun 0 Bulan 1 Hari.
     ''' </summary>
     Public Shared Function GetAge(ByVal TanggalAwal As Date, ByVal TanggalAkhir As Date) As String
-        GetAge = CStr(DateDiff(DateInterval.Year, TanggalAwal, TanggalAkhir)) & " Tahun " _
-       & CStr(DateDiff(DateInterval.Month, TanggalAwal, TanggalAkhir) Mod 12) & " Bulan " _
-       & CStr(DateDiff(DateInterval.Day, TanggalAwal, TanggalAkhir) Mod 30) & " Hari"
+        ' DateDiff counts the month boundaries crossed, one more than the completed months when
+        ' the end falls earlier in its month than the start did.
+        Dim Bulan As Long = DateDiff(DateInterval.Month, TanggalAwal, TanggalAkhir)
+        If DateAdd(DateInterval.Month, Bulan, TanggalAwal) > TanggalAkhir Then Bulan -= 1
+        GetAge = CStr(Bulan \ 12) & " Tahun " _
+       & CStr(Bulan Mod 12) & " Bulan " _
+       & CStr(DateDiff(DateInterval.Day, DateAdd(DateInterval.Month, Bulan, TanggalAwal), TanggalAkhir)) & " Hari"
     End Function
 
     ''' <summary>
@@ -99,46 +102,47 @@ Public Class CGeneral
         Dim zaquarius1, zaquarius2, zpisces1, zpisces2, zaries1, zaries2, ztaurus1, ztaurus2 As String
         Dim zgemini1, zgemini2, zcancer1, zcancer2, zleo1, zleo2, zvirgo1, zvirgo2, zlibra1, zlibra2 As String
 
-        ' Boundaries are built in the birth year, so only month and day decide the sign.
+        ' Boundaries are built in the birth year, so only month and day decide the sign. They are
+        ' midnights, so the time of day is dropped from the birth date.
         Dim BirthYear As String = CStr(BirthDate.Year)
+        BirthDate = BirthDate.Date
 
-        zscorpio1 = "10/23/" & BirthYear
-        zscorpio2 = "11/21/" & BirthYear
+        zscorpio1 = BirthYear & "-10-23"
+        zscorpio2 = BirthYear & "-11-21"
 
-        zsagitarious1 = "11/21/" & BirthYear
-        zsagitarious2 = "12/21/" & BirthYear
+        zsagitarious1 = BirthYear & "-11-21"
+        zsagitarious2 = BirthYear & "-12-21"
 
-        zcapricorn1 = "12/22/" & BirthYear
-        zcapricorn2 = "12/31/" & BirthYear
-        zcapricorn3 = "01/01/" & BirthYear
-        zcapricorn4 = "01/19/" & BirthYear
-        zaquarius1 = "01/20/" & BirthYear
-        zaquarius2 = "02/17/" & BirthYear
+        zcapricorn1 = BirthYear & "-12-22"
+        zcapricorn2 = BirthYear & "-12-31"
+        zcapricorn3 = BirthYear & "-01-01"
+        zcapricorn4 = BirthYear & "-01-19"
+        zaquarius1 = BirthYear & "-01-20"
+        zaquarius2 = BirthYear & "-02-17"
 
-        zpisces1 = "02/18/" & BirthYear
-        zpisces2 = "03/19/" & BirthYear
+        zpisces1 = BirthYear & "-02-18"
+        zpisces2 = BirthYear & "-03-19"
 
-        zaries1 = "03/20/" & BirthYear
-        zaries2 = "04/19/" & BirthYear
-        ztaurus1 = "04/20/" & BirthYear
-        ztaurus2 = "05/19/" & BirthYear
+        zaries1 = BirthYear & "-03-20"
+        zaries2 = BirthYear & "-04-19"
+        ztaurus1 = BirthYear & "-04-20"
+        ztaurus2 = BirthYear & "-05-19"
 
-        zgemini1 = "05/20/" & BirthYear
-        zgemini2 = "06/20/" & BirthYear
-        zcancer1 = "06/21/" & BirthYear
-        zcancer2 = "07/21/" & BirthYear
+        zgemini1 = BirthYear & "-05-20"
+        zgemini2 = BirthYear & "-06-20"
+        zcancer1 = BirthYear & "-06-21"
+        zcancer2 = BirthYear & "-07-21"
 
-        zleo1 = "07/22/" & BirthYear
-        zleo2 = "08/22/" & BirthYear
-        zvirgo1 = "08/23/" & BirthYear
-        zvirgo2 = "09/21/" & BirthYear
+        zleo1 = BirthYear & "-07-22"
+        zleo2 = BirthYear & "-08-22"
+        zvirgo1 = BirthYear & "-08-23"
+        zvirgo2 = BirthYear & "-09-21"
 
-        zlibra1 = "09/22/" & BirthYear
-        zlibra2 = "10/22/" & BirthYear
+        zlibra1 = BirthYear & "-09-22"
+        zlibra2 = BirthYear & "-10-22"
 
-        ' The strings are month/day/year, and CDate reads them in the current culture's date
-        ' order. Ranges are tested in order, so 21 November, listed for both Scorpio and
-        ' Sagittarius, returns Scorpio.
+        ' The strings are year-month-day, which CDate reads the same in every culture. Ranges are
+        ' tested in order, so 21 November, listed for both Scorpio and Sagittarius, returns Scorpio.
         If BirthDate >= CDate(zscorpio1) AndAlso BirthDate <= CDate(zscorpio2) Then
             Return "Scorpio"
         ElseIf BirthDate >= CDate(zsagitarious1) AndAlso BirthDate <= CDate(zsagitarious2) Then
