@@ -1,11 +1,15 @@
 Public Class CGeneral
     ''' <summary>
-    ''' A new Random on each call is seeded from the system clock, so calls within the same clock
-    ''' tick return the same number. The value runs from 0 to Integer.MaxValue - 1.
+    ''' One generator for every call: a new Random per call would be seeded from the system clock,
+    ''' and calls within the same clock tick would return the same numbers.
+    ''' </summary>
+    Private Shared ReadOnly rnd As New System.Random
+
+    ''' <summary>
+    ''' The value runs from 0 to Integer.MaxValue - 1.
     ''' </summary>
     Public Shared ReadOnly Property GetRandomNumber() As Integer
         Get
-            Dim rnd As New System.Random
             Return rnd.Next
         End Get
     End Property
@@ -15,7 +19,6 @@ Public Class CGeneral
     ''' </summary>
     Public Shared Function GetRandomString(Optional ByVal StringLength As Integer = 20) As String
         Dim res As String = "", charCode As Integer
-        Dim rnd As New Random
         For i As Integer = 1 To StringLength
             ' 25 * NextDouble lies in [0, 25), and assigning it to an Integer rounds .5 to the
             ' nearest even number, giving codes 97 to 122 (a to z). For example, 0.5 gives 12.5,

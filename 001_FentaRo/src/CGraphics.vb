@@ -3,6 +3,12 @@ Public Class CGraphics
 #Region "Brush Color"
 
     ''' <summary>
+    ''' One generator for every pick: a new Random per call would be seeded from the system clock,
+    ''' and picks within the same clock tick would return the same brush.
+    ''' </summary>
+    Private Shared ReadOnly r As New Random
+
+    ''' <summary>
     ''' Returns one of the 132 palette brushes, with each index from 0 to 131 equally likely.
     ''' Transparent is among them, so a pick can draw nothing visible.
     ''' </summary>
@@ -13,7 +19,6 @@ Public Class CGraphics
         ' A Byte holds 0 to 255. That is enough for indices up to 131, but the upper bound below
         ' must stay at 256 or less or the assignment overflows.
         Dim n As Byte
-        Dim r As New Random
         ' The upper bound is exclusive, so Next(0, 132) yields 0 through 131, exactly the indices
         ' of the 132 entries in BrushColorListAL. If entries are added or removed there, this
         ' number must change with them. A higher bound throws on the index, and a lower one never
