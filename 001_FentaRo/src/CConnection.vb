@@ -50,9 +50,10 @@ Public Class CConnection
     End Function
 
     ''' <summary>
-    ''' The name must match a member name exactly, including case; any other text returns Nothing.
+    ''' The name must match a member name exactly, including case; any other text returns Nothing,
+    ''' which as the enum is MsAccess2000.
     ''' </summary>
-    Public Shared Function GetServerTypeEnum(ByVal ServerTypeName As String) As String
+    Public Shared Function GetServerTypeEnum(ByVal ServerTypeName As String) As EServerType
         Select Case ServerTypeName
             Case "MsAccess2000"
                 Return EServerType.MsAccess2000
