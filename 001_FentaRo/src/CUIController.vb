@@ -337,7 +337,7 @@ Public Class CUIController
     ''' </summary>
     Public Shared IsStopLooping As Boolean = False
 
-    Private Declare Sub keybd_event Lib "user32.dll" (ByVal bVk As Integer, ByVal bScan As Integer, ByVal dwFlags As Long, ByVal dwExtraInfo As Long)
+    Private Declare Sub keybd_event Lib "user32.dll" (ByVal bVk As Integer, ByVal bScan As Integer, ByVal dwFlags As Integer, ByVal dwExtraInfo As IntPtr)
 
     ''' <summary>
     ''' Returns the number of hits Find reported. It returns 0 when stopped, when the box is
@@ -491,6 +491,7 @@ Public Class CUIController
         ' same on every row.
         Dim backBrush As System.Drawing.Drawing2D.LinearGradientBrush = New System.Drawing.Drawing2D.LinearGradientBrush(New Point(0, 0), New Point(Control.Width, 0), Color.OliveDrab, Color.FromArgb(64, 64, 0))
         g.FillRectangle(backBrush, Control.ClientRectangle)
+        backBrush.Dispose()
 
     End Sub
 
