@@ -32,6 +32,25 @@ Public Class DatabaseTests
     End Sub
 
     <Fact>
+    Public Sub ConfigMatchesTheWholeNameAndKeepsEqualsSignsInValues()
+        Dim Table As New DataTable
+        Table.Columns.Add("ConfigName")
+        Table.Columns.Add("ConfigValue")
+        Table.Rows.Add("UserName", "fentaro")
+        Table.Rows.Add("Name", "a=b")
+        Dim FilePath As String = Path.GetTempFileName()
+        CApplication.SaveApplicationConfig(FilePath, Table)
+
+        Assert.Equal("a=b", CApplication.GetApplicationConfig(FilePath, "Name"))
+        Assert.Equal("a=b", CApplication.GetApplicationConfigHT(FilePath)("Name"))
+        Assert.Equal("a=b", CApplication.GetApplicationConfigDT(FilePath).Rows(1)("ConfigValue"))
+        Assert.True(CApplication.SetApplicationConfig(FilePath, "Name", "c"))
+        Dim Config As Hashtable = CApplication.GetApplicationConfigHT(FilePath)
+        Assert.Equal({"fentaro", "c"}, {Config("UserName"), Config("Name")})
+        Assert.Empty(Messages)
+    End Sub
+
+    <Fact>
     Public Sub MySQLConnectionStringTakesTheGivenServer()
         CConnection.SetConnectionString(CConnection.EServerType.MySQL, "localhost", "fentaro", "fentaro", "pw", True)
         Assert.Equal("Server=localhost;Database=fentaro;User Id=fentaro;Password=pw", CConnection.ConnectionString)

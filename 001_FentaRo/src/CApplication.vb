@@ -90,9 +90,9 @@ Public Class CApplication
             Dim ConfParameter() As String = Nothing
             For i As Integer = 0 To DefaultConf.Length - 1
                 If DefaultConf(i).Contains("=") Then
-                    ConfParameter = Split(DefaultConf(i), "=")
-                    ' Only text between the first and second "=" is kept as the value. A duplicate
-                    ' name makes Add throw, which leaves a partly filled table.
+                    ConfParameter = Split(DefaultConf(i), "=", 2)
+                    ' Everything after the first "=" is the value. A duplicate name makes Add
+                    ' throw, which leaves a partly filled table.
                     GetApplicationConfigHT.Add(ConfParameter(0), ConfParameter(1))
                 End If
             Next
@@ -116,7 +116,7 @@ Public Class CApplication
             Dim ConfParameter() As String = Nothing
             For i As Integer = 0 To DefaultConf.Length - 1
                 If DefaultConf(i).Contains("=") Then
-                    ConfParameter = Split(DefaultConf(i), "=")
+                    ConfParameter = Split(DefaultConf(i), "=", 2)
                     Dim Row As DataRow = GetApplicationConfigDT.NewRow
                     Row.Item("ConfigName") = ConfParameter(0)
                     Row.Item("ConfigValue") = ConfParameter(1)
@@ -140,9 +140,9 @@ Public Class CApplication
             Dim DefaultConf() As String = Split(str, vbLf)
             Dim ConfParameter() As String = Nothing
             For i As Integer = 0 To DefaultConf.Length - 1
-                ' Any line containing the name anywhere matches, and the first such line wins.
-                If DefaultConf(i).Contains(ParameterName) Then
-                    ConfParameter = Split(DefaultConf(i), "=")
+                ' Only the line that starts with the name and "=" matches.
+                If DefaultConf(i).StartsWith(ParameterName & "=") Then
+                    ConfParameter = Split(DefaultConf(i), "=", 2)
                     Return ConfParameter(1)
                 End If
             Next
@@ -162,21 +162,22 @@ Public Class CApplication
             Dim DefaultConf() As String = Split(str, vbLf)
             Dim ConfParameter() As String
             For i As Integer = 0 To DefaultConf.Length - 1
-                If DefaultConf(i).Contains(ParameterName) Then
-                    ConfParameter = Split(DefaultConf(i), "=")
-                    ' Replace changes every identical copy of that line in the file text.
-                    str = str.Replace(DefaultConf(i), ConfParameter(0) & "=" & ParameterValue)
-                    ' The file is rewritten only when a line matched. Otherwise the function still
-                    ' returns True.
+                If DefaultConf(i).StartsWith(ParameterName & "=") Then
+                    ConfParameter = Split(DefaultConf(i), "=", 2)
+                    ' Only this line is changed; the others are joined back as they were.
+                    DefaultConf(i) = ConfParameter(0) & "=" & ParameterValue
+                    str = Join(DefaultConf, vbLf)
+                    ' The file is rewritten only when a line matched. Otherwise the function
+                    ' returns False.
                     IO.File.WriteAllText(Path1, CCryptography.Rijndael.Encrypt(str, CApplication.SavedKeyApplicationSetting, CApplication.SavedIVApplicationSetting, "", ""))
-                    Exit For
+                    Return True
                 End If
             Next
         Catch ex As Exception
             MsgBox(ex.Message, MsgBoxStyle.Critical)
             Return False
         End Try
-        Return True
+        Return False
     End Function
     Public Shared Function SaveApplicationConfig(ByVal Path As String, ByVal TableData As DataTable) As String
         SaveApplicationConfig = Nothing
