@@ -93,6 +93,19 @@ Public Class MP3PlayerOrganizerTests
     End Sub
 
     <Fact>
+    Public Sub AnEncryptedFileStaysEncryptedWhenItsTableDoesNotLoad()
+        Dim Table As New DataTable
+        Table.Columns.Add("Nomor_Surat")
+        Table.Rows.Add("2")
+        Assert.True(CXML.SaveXML(Table, "PlaylistData", ModuleApplication.PlayListFilePath, True))
+        Assert.False(CXML.LoadXML(New DataTable("Other"), ModuleApplication.PlayListFilePath, True))
+        Assert.DoesNotContain("Nomor_Surat", File.ReadAllText(ModuleApplication.PlayListFilePath))
+        Dim Loaded As New DataTable
+        Assert.True(CXML.LoadXML(Loaded, ModuleApplication.PlayListFilePath, True))
+        Assert.Equal("2", Loaded.Rows(0)(0))
+    End Sub
+
+    <Fact>
     Public Sub ASavedFileLoadsBackWithAllColumnsAndItsRows()
         Dim Form As Form1 = StartWith({"114", "An-Nas"}, {"1", Nothing, "Pembukaan", Nothing, Nothing, "\MP3 Files\1_1", "1"})
         Dim Table As DataTable = Form.DGV.DataSource

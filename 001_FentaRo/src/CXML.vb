@@ -18,15 +18,17 @@ Public Class CXML
             Dim FileContent As String = ""
             FileContent = System.IO.File.ReadAllText(FileName)
             ' The file is decrypted in place so ReadXml can read it from disk, then encrypted
-            ' again below.
+            ' again below, also when ReadXml fails.
             FileContent = CCryptography.Rijndael.Decrypt(FileContent, "", "")
             System.IO.File.WriteAllText(FileName, FileContent)
 
-            DataTablex.ReadXml(FileName)
-
-            FileContent = System.IO.File.ReadAllText(FileName)
-            FileContent = CCryptography.Rijndael.Encrypt(FileContent, "", "", "", "")
-            System.IO.File.WriteAllText(FileName, FileContent)
+            Try
+                DataTablex.ReadXml(FileName)
+            Finally
+                FileContent = System.IO.File.ReadAllText(FileName)
+                FileContent = CCryptography.Rijndael.Encrypt(FileContent, "", "", "", "")
+                System.IO.File.WriteAllText(FileName, FileContent)
+            End Try
 
             Return True
         Catch ex As Exception
