@@ -90,6 +90,8 @@ Public Class MP3PlayerOrganizerTests
         Form.DGV.Rows(0).Cells(0).Value = "2"
         Form.DGV.Rows(0).Cells(6).Value = "1,3,10"
         Assert.Equal("\MP3 Files\2_1,\MP3 Files\2_3,\MP3 Files\2_10", Form.DGV.Rows(0).Cells(5).Value)
+        Form.DGV.Rows(0).Cells(6).Value = DBNull.Value
+        Assert.Equal("\MP3 Files\2_", Form.DGV.Rows(0).Cells(5).Value)
     End Sub
 
     <Fact>

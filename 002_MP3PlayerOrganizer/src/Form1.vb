@@ -54,7 +54,8 @@ Public Class Form1
 
         If e.ColumnIndex = 6 Then
             Dim Buff As String = ""
-            Dim Ar As String() = Split(DGV.Rows(e.RowIndex).Cells(6).Value, ",")
+            ' A cleared cell holds DBNull, which is taken as an empty text.
+            Dim Ar As String() = Split(DGV.Rows(e.RowIndex).Cells(6).Value & "", ",")
 
             For i As Integer = 0 To Ar.Length - 1
                 ' Example: chapter 2 with splits "1,3" gives "\MP3 Files\2_1,\MP3 Files\2_3,".
