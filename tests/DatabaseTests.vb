@@ -78,6 +78,16 @@ Public Class DatabaseTests
     End Sub
 
     <Fact>
+    Public Sub FieldSizesAndBlobsAreReadThroughMySQL()
+        Assert.Equal(255, CCommand.GetFieldSize("HadistBab", "HadistBabTitle"))
+        Assert.Equal(New Byte() {65, 66, 67}, CCommand.BlobToByte("SELECT UNHEX('414243')"))
+        Assert.Equal(New Byte() {65, 66, 67}, CCommand.ImageToByte(Nothing, "SELECT UNHEX('414243')"))
+        Assert.True(CCommand.IsTextExistFromBlob("SELECT UNHEX('414243')", "BC"))
+        Assert.False(CCommand.IsTextExistFromBlob("SELECT IsiHadist FROM HadistIsi", "BC"))
+        Assert.Empty(Messages)
+    End Sub
+
+    <Fact>
     Public Sub AFailingQueryReportsNoSuccess()
         Dim IsSuccess As Boolean = True
         Dim Rows As DataTable = CCommand.ExecDataAdapter("SELECT Nothing FROM NoSuchTable", IsSuccess)

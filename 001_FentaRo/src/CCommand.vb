@@ -79,6 +79,11 @@ Public Class CCommand
 
         Select Case CConnection.ServerType
             Case CConnection.EServerType.MYSQL
+                ' Reads the column's maximum character length from information_schema for the
+                ' current database. Table and column names are passed as parameters.
+                SQL = "SELECT CHARACTER_MAXIMUM_LENGTH FROM information_schema.COLUMNS " + _
+                                "WHERE TABLE_SCHEMA=DATABASE() AND TABLE_NAME=?TableName AND COLUMN_NAME=?FieldName"
+
                 Dim MySQLConnection As MySqlConnection
                 Dim MySQLCommand As MySqlCommand
                 MySQLConnection = New MySqlConnection(CConnection.ConnectionString)
@@ -86,6 +91,8 @@ Public Class CCommand
                 With MySQLCommand
                     .Connection = MySQLConnection
                     .CommandText = SQL
+                    .Parameters.AddWithValue("?TableName", If(TableName, ""))
+                    .Parameters.AddWithValue("?FieldName", If(FieldName, ""))
                     Try
                         MySQLConnection.Open()
                         GetFieldSize = CInt(.ExecuteScalar)
@@ -1244,20 +1251,29 @@ Public Class CCommand
     Overloads Shared Function BlobToByte(ByVal SqlSelectQuery As String) As Byte()
         ' Se puede cambiar la cadena de conexión, uso de otros proveedores
         Dim sConexion As String = CConnection.ConnectionString
-        ' This method always uses OLE DB, whatever CConnection.ServerType is set to.
-        Dim oConexion As New OleDbConnection(sConexion)
+        ' CConnection.ServerType picks the provider, as in the other members.
+        Dim oConexion As Common.DbConnection
+        Select Case CConnection.ServerType
+            Case CConnection.EServerType.MYSQL
+                oConexion = New MySqlConnection(sConexion)
+            Case CConnection.EServerType.SQL2000, CConnection.EServerType.SQL2005
+                oConexion = New SqlConnection(sConexion)
+            Case Else
+                oConexion = New OleDbConnection(sConexion)
+        End Select
 
         ' Objeto Comando para leer los datos
         ', nuevamente el provider es el responsable del formato 
         ' de texto SQL
-        Dim oComando As New OleDbCommand(SqlSelectQuery, oConexion)
+        Dim oComando As Common.DbCommand = oConexion.CreateCommand()
+        oComando.CommandText = SqlSelectQuery
 
         BlobToByte = Nothing
 
         Try
             oConexion.Open()
 
-            Dim oReader As OleDbDataReader = oComando.ExecuteReader(CommandBehavior.SequentialAccess)
+            Dim oReader As Common.DbDataReader = oComando.ExecuteReader(CommandBehavior.SequentialAccess)
             If oReader.Read() Then
                 ' Column 0 of the first row must hold binary data. A DBNull makes DirectCast
                 ' throw, and the method returns Nothing. No row also returns Nothing.
@@ -1588,8 +1604,8 @@ Public Class CCommand
         ' case-sensitive and ordinal.
         strTemporaryFileName = Directory.GetCurrentDirectory() & "\tempsearch" & CStr(CGeneral.GetRandomNumber)
 ' This loops until the name is free, because BlobToFile creates its file with CreateNew and fails
-' on an existing path. If the query returns no row, no file is written and ReadAllText throws to
-' the caller.
+' on an existing path. If the query returns no row or BlobToFile fails, no file is written and the
+' text counts as not found.
 Repeat:
         ' The Temporeary
         If File.Exists(strTemporaryFileName) = True Then
@@ -1598,7 +1614,7 @@ Repeat:
         End If
 
         '' Convert SO ke file temporary
-        BlobToFile(SQL, strTemporaryFileName)
+        If BlobToFile(SQL, strTemporaryFileName) = False OrElse File.Exists(strTemporaryFileName) = False Then Return False
 
         '' Baca reminder NOTE !
         strNoteContent = File.ReadAllText(strTemporaryFileName)
@@ -1626,12 +1642,22 @@ Repeat:
             ' 2) ABRIR LA CONEXIÓN
             Dim iImagen As Image = Nothing
 
-            Dim oCon As New OleDbConnection(CConnection.ConnectionString)
+            ' CConnection.ServerType picks the provider, as in the other members.
+            Dim oCon As Common.DbConnection
+            Select Case CConnection.ServerType
+                Case CConnection.EServerType.MYSQL
+                    oCon = New MySqlConnection(CConnection.ConnectionString)
+                Case CConnection.EServerType.SQL2000, CConnection.EServerType.SQL2005
+                    oCon = New SqlConnection(CConnection.ConnectionString)
+                Case Else
+                    oCon = New OleDbConnection(CConnection.ConnectionString)
+            End Select
             oCon.Open()
 
             ' 3) ABRIR EL LECTOR (LEEMOS LOS DATOS) 
-            Dim oCmd As New OleDbCommand(SelectSql, oCon)
-            Dim oLecto As OleDbDataReader = oCmd.ExecuteReader(CommandBehavior.SequentialAccess)
+            Dim oCmd As Common.DbCommand = oCon.CreateCommand()
+            oCmd.CommandText = SelectSql
+            Dim oLecto As Common.DbDataReader = oCmd.ExecuteReader(CommandBehavior.SequentialAccess)
 
             ' 4) LEEMOS LOS DATOS MEDIANTE EL LECTOR
             Dim strImagenURL As String = Nothing
