@@ -2,7 +2,12 @@ Public Class FormCryptographyRijndael
 
     Private Sub btEncrypt_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btEncrypt.Click
         If RichTextBox1.Text.Trim.Length = 0 Then Return
-        RichTextBox2.Text = CCryptography.Rijndael.Encrypt(RichTextBox1.Text, "", "", txtSavedKeyE.Text, txtSavedIVE.Text)
+        Try
+            RichTextBox2.Text = CCryptography.Rijndael.Encrypt(RichTextBox1.Text, "", "", txtSavedKeyE.Text, txtSavedIVE.Text)
+        Catch ex As Exception
+            MsgBox(ex.Message, MsgBoxStyle.Critical)
+            Return
+        End Try
         txtSavedKeyE.Text = Convert.ToBase64String(CCryptography.Rijndael.Key)
         txtSavedIVE.Text = Convert.ToBase64String(CCryptography.Rijndael.IV)
 
@@ -17,10 +22,14 @@ Public Class FormCryptographyRijndael
     Private Sub btDecrypt_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btDecrypt.Click
         If RichTextBox3.Text.Trim.Length = 0 Then Return
         ' Decrypt takes no key or IV arguments, so Key and IV must be set first. Text that is not
-        ' valid Base64 makes FromBase64String throw here.
-        CCryptography.Rijndael.Key = Convert.FromBase64String(txtSavedKeyD.Text)
-        CCryptography.Rijndael.IV = Convert.FromBase64String(txtSavedIVD.Text)
-        RichTextBox4.Text = CCryptography.Rijndael.Decrypt(RichTextBox3.Text, "", "")
+        ' valid Base64, or a key that does not match, is reported in a message.
+        Try
+            CCryptography.Rijndael.Key = Convert.FromBase64String(txtSavedKeyD.Text)
+            CCryptography.Rijndael.IV = Convert.FromBase64String(txtSavedIVD.Text)
+            RichTextBox4.Text = CCryptography.Rijndael.Decrypt(RichTextBox3.Text, "", "")
+        Catch ex As Exception
+            MsgBox(ex.Message, MsgBoxStyle.Critical)
+        End Try
     End Sub
 
     Private Sub Form1_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load

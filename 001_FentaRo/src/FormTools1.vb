@@ -40,6 +40,9 @@ Public Class FormTools1
 
     Private Sub SaveData()
         Try
+            ' Save is off until the verses are saved, so a click while the loop below lets events
+            ' run cannot start it again.
+            btSaveData.Enabled = False
             If SplitData() = False Then
                 Exit Sub
             End If
@@ -75,7 +78,8 @@ Public Class FormTools1
             ' Stops at JCnt - 2 so the trailing piece is skipped, which matches the count shown.
             For A As Integer = 0 To JCnt - 2
                 Dim DBV As New CTwoArraylist
-                DBV.Add("IDSurat", txtNomorSurat.Text)
+                ' The number checked above, not the text box, which can be edited meanwhile.
+                DBV.Add("IDSurat", NomorSurat)
                 ' Verse numbers start at 1.
                 DBV.Add("Ayat", A + 1)
                 DBV.Add("IsiSurat", Result(A))
@@ -83,7 +87,7 @@ Public Class FormTools1
                 CCommand.ExecInsertOrUpdate("SuratIsi", DBV, CCommand.InsertOrUpdate.Insert, "")
                 Me.Text = A + 1 & " of " & (JCnt - 1)
                 ' Repaints the title while the loop runs. Clicks are also handled during this
-                ' time.
+                ' time, but Save is off.
                 Application.DoEvents()
             Next
             txtNomorSurat.Text = ""
@@ -91,6 +95,8 @@ Public Class FormTools1
             MsgBox("Data has been saved", MsgBoxStyle.Information)
         Catch ex As Exception
             MsgBox(ex.Message, MsgBoxStyle.Critical)
+        Finally
+            btSaveData.Enabled = True
         End Try
     End Sub
 

@@ -29,6 +29,9 @@ Public Class FormTools3
 
     Private Sub SaveData()
         Try
+            ' Save is off until the transfer ends, so a click while the loop below lets events run
+            ' cannot start it again.
+            Button1.Enabled = False
             txtLog.Text &= "Loading Data From SQL" & vbNewLine
 
             Dim sSQL As String = "SELECT * FROM Quran"
@@ -47,17 +50,20 @@ Public Class FormTools3
 
             Catch ex As SqlClient.SqlException
                 MsgBox(ex.Message, MsgBoxStyle.Critical)
+                Exit Sub
             Catch ex As Exception
                 MsgBox(ex.Message, MsgBoxStyle.Critical)
+                Exit Sub
             Finally
                 If cmd Is Nothing = False Then cmd.Dispose()
                 If cnn Is Nothing = False Then cnn.Close()
                 If cnn Is Nothing = False Then cnn.Dispose()
             End Try
 
-            ' This runs even when the SQL load failed; dt then has no rows, so nothing is inserted
-            ' after the delete.
-            Call CCommand.ExecNonQuery("DELETE FROM SuratTerjemah WHERE IDTypeTerjemah=" & CLng(cbbTypeTerjemah.SelectedValue))
+            ' This runs only when the SQL load succeeded, so a failed load keeps the existing rows.
+            ' The type is read once, so a change of selection during the loop does not move rows.
+            Dim IDTypeTerjemah As Long = CLng(cbbTypeTerjemah.SelectedValue)
+            Call CCommand.ExecNonQuery("DELETE FROM SuratTerjemah WHERE IDTypeTerjemah=" & IDTypeTerjemah)
             txtLog.Text &= "Deleting Existed MsAccess Data" & vbNewLine
 
             txtLog.Text &= "Starting transfering data from SQL to MsAccess" & vbNewLine
@@ -65,7 +71,7 @@ Public Class FormTools3
             Dim TotData As Integer = dt.Rows.Count
             For i As Integer = 0 To TotData - 1
                 Dim Arry As New CTwoArraylist
-                Arry.Add("IDTypeTerjemah", cbbTypeTerjemah.SelectedValue)
+                Arry.Add("IDTypeTerjemah", IDTypeTerjemah)
                 ' Columns are read by position: 2 chapter, 3 verse, 4 translation text, so the
                 ' Quran table's column order must match.
                 Arry.Add("IDSurat", dt.Rows(i)(2))
@@ -82,6 +88,8 @@ Public Class FormTools3
             MsgBox("Data has been saved", MsgBoxStyle.Information)
         Catch ex As Exception
             MsgBox(ex.Message, MsgBoxStyle.Critical)
+        Finally
+            Button1.Enabled = True
         End Try
     End Sub
 
