@@ -71,6 +71,8 @@ Public Class UCPrint
     ' Variables for Textual printing
     ' It is usefull for the program that need to generate Text Document
     Dim TextData As String = Nothing
+    ' The whole text, which InitializePrint gives back to TextData for each run.
+    Dim TextDataWhole As String = Nothing
     Dim IsPrintTextData As Boolean = False
     Dim DelimiterSplittingData As String = vbCrLf
 
@@ -93,15 +95,15 @@ Public Class UCPrint
         DGV = DGVx
         AcceptorChildForm = AcchildForm
 
-        PrintDocument1.DefaultPageSettings.PaperSize = PrintDocument1.PrinterSettings.PaperSizes.Item(9)
+        ' A4 where the printer lists it; otherwise the printer's default paper stays.
+        PrintDocument1.DefaultPageSettings.PaperSize = If(PrintDocument1.PrinterSettings.PaperSizes.Cast(Of Printing.PaperSize).FirstOrDefault(Function(p) p.Kind = Printing.PaperKind.A4), PrintDocument1.DefaultPageSettings.PaperSize)
         PageSetupDialog1.PageSettings = PrintDocument1.DefaultPageSettings
         PrintDocument1.DefaultPageSettings.Margins = New Printing.Margins(Me.MarginLeft, Me.MarginRight,
                                                                           Me.MarginTop, Me.MarginBottom)
     End Sub
 
     ''' <summary>
-    ''' The table is copied because the null replacement during wrapping writes "" back into the
-    ''' grid's cells, which updates the bound copy and not the caller's table.
+    ''' The hidden grid is bound to a copy of the table, so the caller's table stays apart from it.
     ''' </summary>
     Public Sub New(ParentForm As Form, dtx As DataTable,
                    vAcceptorPrintHasInit As AcceptPrintHasInit, Optional AcchildForm As SetChildForm = Nothing)
@@ -127,7 +129,7 @@ Public Class UCPrint
 
         AcceptorChildForm = AcchildForm
 
-        PrintDocument1.DefaultPageSettings.PaperSize = PrintDocument1.PrinterSettings.PaperSizes.Item(9)
+        PrintDocument1.DefaultPageSettings.PaperSize = If(PrintDocument1.PrinterSettings.PaperSizes.Cast(Of Printing.PaperSize).FirstOrDefault(Function(p) p.Kind = Printing.PaperKind.A4), PrintDocument1.DefaultPageSettings.PaperSize)
         PageSetupDialog1.PageSettings = PrintDocument1.DefaultPageSettings
         PrintDocument1.DefaultPageSettings.Margins = New Printing.Margins(Me.MarginLeft, Me.MarginRight,
                                                                           Me.MarginTop, Me.MarginBottom)
@@ -141,13 +143,14 @@ Public Class UCPrint
         InitializeComponent()
         AcceptorPrintHasInit = vAcceptorPrintHasInit
         Me.TextData = TextData
+        TextDataWhole = TextData
         IsPrintTextData = True
         Me.DelimiterSplittingData = DelimiterSplittingData
         ' IIf evaluates both branches, so a new Font is created even when a font is passed in.
         Me.FontData = IIf(FontData IsNot Nothing, FontData, New Font("Arial", 8))
         AcceptorChildForm = AcchildForm
 
-        PrintDocument1.DefaultPageSettings.PaperSize = PrintDocument1.PrinterSettings.PaperSizes.Item(9)
+        PrintDocument1.DefaultPageSettings.PaperSize = If(PrintDocument1.PrinterSettings.PaperSizes.Cast(Of Printing.PaperSize).FirstOrDefault(Function(p) p.Kind = Printing.PaperKind.A4), PrintDocument1.DefaultPageSettings.PaperSize)
         PageSetupDialog1.PageSettings = PrintDocument1.DefaultPageSettings
         PrintDocument1.DefaultPageSettings.Margins = New Printing.Margins(Me.MarginLeft, Me.MarginRight,
                                                                           Me.MarginTop, Me.MarginBottom)
@@ -275,7 +278,7 @@ Public Class UCPrint
             End If
         Else
             PageCount = 1
-
+            TextData = TextDataWhole
         End If
 
         ' A new document is made on every run, so PrintPage has exactly one handler. Adding the
@@ -296,7 +299,7 @@ Public Class UCPrint
         End If
 
 
-        PositionMarginLeft = Me.MarginLeft + MarginTopAddedForTitle
+        PositionMarginLeft = Me.MarginLeft
         PositionMarginTop = Me.MarginTop + MarginTopAddedForTitle
         ' Rows start below the grid's own header height, not below a measured print header.
         PositionMarginTopOfData = PositionMarginTop + DGV.ColumnHeadersHeight
@@ -380,25 +383,25 @@ Public Class UCPrint
             'Menentukan column bound (pemisah kolom) yaitu 'koma' pada excel
 
             For j As Integer = 0 To NumberOfColumn - 1
-                ' CStr throws on DBNull, so nulls become "" in the grid itself before the value is
-                ' measured or copied.
-                If IsDBNull(DGV.Rows(iRow).Cells(j).Value) Then DGV.Rows(iRow).Cells(j).Value = ""
+                ' CStr throws on DBNull, so a null is measured and copied as "". The grid's cell keeps
+                ' it: a typed column would not take "", and the grid may be the caller's.
+                Dim CellValue As Object = IIf(IsDBNull(DGV.Rows(iRow).Cells(j).Value), "", DGV.Rows(iRow).Cells(j).Value)
 
                 If DGV.Columns(j).Visible Then
 
-                    Dim sSizeOfWord As Single = TextRenderer.MeasureText(CStr(DGV.Rows(iRow).Cells(j).Value), FontData, New Size(0, 0), TextFormatFlags.NoPadding).Width
+                    Dim sSizeOfWord As Single = TextRenderer.MeasureText(CStr(CellValue), FontData, New Size(0, 0), TextFormatFlags.NoPadding).Width
 
                     'Memecah kata yang memiliki spasi, lebih satu kata, dan lebih dari satu baris
                     If sSizeOfWord <= aListColumnWidth(iCol) Then
 
-                        dRow.Item(iCol) = CStr(DGV.Rows(iRow).Cells(j).Value)
+                        dRow.Item(iCol) = CStr(CellValue)
 
                     Else ' Jika kata memiliki spasi, lebih satu kata, dan lebih dari satu baris
                         Dim sCounter As Single
                         Dim arStr() As String = Nothing
 
                         ' Split untuk memisahkan kata
-                        arStr = Split(CStr(DGV.Rows(iRow).Cells(j).Value), " ")
+                        arStr = Split(CStr(CellValue), " ")
 
                         Dim arStrX As String()
                         Dim sTmp As String = ""
@@ -525,8 +528,6 @@ Public Class UCPrint
                     If counter <> 0 Then
                         arOverWidth.Add(j)
                         dx = PositionMarginLeft + aListColumnWidth(counter)
-                    Else
-                        Continue For
                     End If
                 End If
                 counter += 1
@@ -544,7 +545,8 @@ Public Class UCPrint
         For i As Integer = 0 To NumberOfRow - 1
             CurrentPositionMarginTopOfDatax += dtData.Rows(i).Item("RowHeight")
             If CurrentPositionMarginTopOfDatax > PositionMarginBottom Then
-                CurrentPositionMarginTopOfDatax = PositionMarginTopOfData
+                ' The row that did not fit opens the next page, so its height counts there.
+                CurrentPositionMarginTopOfDatax = PositionMarginTopOfData + dtData.Rows(i).Item("RowHeight")
                 Number += 1
             End If
             dtData.Rows(i).Item("PageNumber") = Number
@@ -557,7 +559,7 @@ Public Class UCPrint
         If IsPrintTextData Then
 
             ' TextData is replaced with the text still to print, so each call prints the next page
-            ' and uses up the text.
+            ' and uses up the text, until InitializePrint gives it back for the next run.
             TextData = CStrings.TitleSplitter(TextData, PositionMarginRight - PositionMarginLeft, FontData, DelimiterSplittingData)
             Dim ar() As String = Split(TextData, DelimiterSplittingData)
             Dim AddingText As New Text.StringBuilder
@@ -741,8 +743,8 @@ Public Class UCPrint
     End Sub
 
     ''' <summary>
-    ''' Always asks for another page. The run stops only when PD_PrintPage sets e.Cancel after the
-    ''' index passes PageCount.
+    ''' Always asks for another page. The run stops only when PD_PrintPage clears e.HasMorePages
+    ''' after the index passes PageCount.
     ''' </summary>
     Private Sub PrintAllData(e As Printing.PrintPageEventArgs)
         PrintPage(Me.CurrentPageIndex, e.Graphics)
@@ -776,8 +778,9 @@ Public Class UCPrint
         End If
 
         If CurrentPageIndex > PageCount Then
-            ' g is the print controller's, which still ends the page on it (on Mono, in the same PDF).
-            e.Cancel = True
+            ' This page is the last one. g is the print controller's, which still ends the page on it
+            ' (on Mono, in the same PDF); cancelling here would abort the whole print job.
+            e.HasMorePages = False
             Exit Sub
         End If
 
