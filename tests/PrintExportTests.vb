@@ -101,6 +101,13 @@ Public Class PrintExportTests
     End Sub
 
     <Fact>
+    Public Sub TablePrintOfChosenPagesPrintsOnlyThosePages()
+        Dim UC As UCPrint = OpenPrintMenu(Grid(Rows(80)))
+        Assert.Equal(2, Print(UC, 2, 3).GetPreviewPageInfo.Length)
+        Assert.Equal(4, Field(UC, "CurrentPageIndex"))
+    End Sub
+
+    <Fact>
     Public Sub PrintLeavesTheNullCellsOfTheCallersGridAsTheyAre()
         Dim Table As DataTable = Rows(2)
         Table.Rows(0)("Nomor") = DBNull.Value

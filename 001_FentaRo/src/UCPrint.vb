@@ -237,7 +237,8 @@ Public Class UCPrint
         End With
 
         If PrintDialog1.ShowDialog = System.Windows.Forms.DialogResult.OK Then
-            If PrintDialog1.AllowSomePages Then
+            ' Pages chosen in the dialog print only those pages; any other choice prints them all.
+            If PrintDialog1.PrinterSettings.PrintRange <> Printing.PrintRange.SomePages Then
                 IsPrintAllPage = True
             Else
                 IsPrintAllPage = False
@@ -755,6 +756,16 @@ Public Class UCPrint
     Private Sub PD_PrintPage(sender As Object, e As Printing.PrintPageEventArgs)
         Dim g As Graphics = e.Graphics
 
+        ' Pages before a chosen range are laid out in order on a scratch image, so the range's
+        ' pages come out as they would in a full run.
+        If Not IsPrintAllPage Then
+            Using Scratch As New Bitmap(1, 1), gScratch As Graphics = Graphics.FromImage(Scratch)
+                Do While CurrentPageIndex < PrintDocument1.PrinterSettings.FromPage AndAlso CurrentPageIndex <= PageCount
+                    PrintPage(CurrentPageIndex, gScratch)
+                    CurrentPageIndex += 1
+                Loop
+            End Using
+        End If
 
         'Mencetak judul diatas header
         If Not Title Is Nothing Then
@@ -773,8 +784,9 @@ Public Class UCPrint
         If IsPrintAllPage Then
             PrintAllData(e)
         Else
-            PageCount = 1
-            CurrentPageIndex += 1
+            PrintAllData(e)
+            ' The run ends after the last page of the range.
+            If CurrentPageIndex > PrintDocument1.PrinterSettings.ToPage Then PageCount = PrintDocument1.PrinterSettings.ToPage
         End If
 
         If CurrentPageIndex > PageCount Then
