@@ -7,7 +7,7 @@ Public Class CWord
     Public Shared Sub TextToWord(ByVal Text As String, Optional ByVal TitleText As String = "")
         Try
             Dim ApWord As Word.Application = New Word.ApplicationClass
-            Dim DoWord As Word.Document = New Word.DocumentClass
+            Dim DoWord As Word.Document = Nothing
             Dim ReleaseObject As Boolean = False
             ' ReleaseObject becomes True only after every step succeeds. Any failure before that
             ' makes the Finally block quit Word.
@@ -51,7 +51,7 @@ Public Class CWord
     Public Shared Sub DatatableToWord(ByVal dt As DataTable, Optional ByVal TitleText As String = "")
         Try
             Dim ApWord As Word.Application = New Word.ApplicationClass
-            Dim DoWord As Word.Document = New Word.DocumentClass
+            Dim DoWord As Word.Document = Nothing
             Dim RowCount, ColumnCount As Integer
             Dim ReleaseObject As Boolean = False
             Try
@@ -101,7 +101,7 @@ Public Class CWord
     Public Shared Sub DatagridViewToWord(ByVal DGV As DataGridView, Optional ByVal TitleText As String = "")
         Try
             Dim ApWord As Word.Application = New Word.ApplicationClass
-            Dim DoWord As Word.Document = New Word.DocumentClass
+            Dim DoWord As Word.Document = Nothing
             Dim RowCount, ColumnCount As Integer
             Dim ReleaseObject As Boolean = False
             Try
@@ -119,6 +119,8 @@ Public Class CWord
                 DoWord.Range(TitleText.Length + 1).Font.Size = 10
                 DoWord.Range.InsertAfter(vbCrLf)
                 For irow As Integer = 0 To RowCount - 1
+                    ' The grid's new-row placeholder holds no data.
+                    If DGV.Rows(irow).IsNewRow Then Continue For
                     Dim strdata As New System.Text.StringBuilder
                     For i As Integer = 0 To ColumnCount - 1
                         ' Hidden columns are left out, so each block lists only the columns shown
