@@ -186,12 +186,15 @@ Public Class CExcel
                 Next
 
                 ' Buat grid / Create grid
-                With xlsSheet.Range(xlsRange(xlsStartRow, 1), xlsRange(xlsStartRow + RowCount - 1, ColCount))
-                    .HorizontalAlignment = Excel.XlHAlign.xlHAlignLeft
-                    .VerticalAlignment = Excel.XlHAlign.xlHAlignCenter
-                    .Borders.LineStyle = Excel.XlLineStyle.xlContinuous
-                    .Font.Size = 8
-                End With
+                ' With no rows the range would reach up into the header row.
+                If RowCount > 0 Then
+                    With xlsSheet.Range(xlsRange(xlsStartRow, 1), xlsRange(xlsStartRow + RowCount - 1, ColCount))
+                        .HorizontalAlignment = Excel.XlHAlign.xlHAlignLeft
+                        .VerticalAlignment = Excel.XlHAlign.xlHAlignCenter
+                        .Borders.LineStyle = Excel.XlLineStyle.xlContinuous
+                        .Font.Size = 8
+                    End With
+                End If
 
                 ' Columns are fitted while wrapping is still off, so widths follow the full length
                 ' of each value before WrapText is turned on.
@@ -272,6 +275,8 @@ Public Class CExcel
 
                 ' Jumlah baris / Rows count
                 RowCount = dgv.Rows.Count
+                ' The new-row placeholder of a grid that lets users add rows holds no data.
+                If dgv.NewRowIndex >= 0 Then RowCount -= 1
 
                 ' Tentukan kolom tersembunyi / Identify the invisible columns
                 InvisibleColumnCount = 0
@@ -325,12 +330,14 @@ Public Class CExcel
                 Next
 
                 ' Buat grid / Create grid
-                With xlsSheet.Range(xlsRange(xlsStartRow, 1), xlsRange(xlsStartRow + RowCount - 1, ColCount - InvisibleColumnCount))
-                    .HorizontalAlignment = Excel.XlHAlign.xlHAlignLeft
-                    .VerticalAlignment = Excel.XlHAlign.xlHAlignCenter
-                    .Borders.LineStyle = Excel.XlLineStyle.xlContinuous
-                    .Font.Size = 8
-                End With
+                If RowCount > 0 Then
+                    With xlsSheet.Range(xlsRange(xlsStartRow, 1), xlsRange(xlsStartRow + RowCount - 1, ColCount - InvisibleColumnCount))
+                        .HorizontalAlignment = Excel.XlHAlign.xlHAlignLeft
+                        .VerticalAlignment = Excel.XlHAlign.xlHAlignCenter
+                        .Borders.LineStyle = Excel.XlLineStyle.xlContinuous
+                        .Font.Size = 8
+                    End With
+                End If
 
                 xlsSheet.Columns.EntireColumn.AutoFit()
                 xlsSheet.Rows.EntireRow.AutoFit()
