@@ -14,8 +14,10 @@ Public Class CImageManipulation
                 Ctl.DrawToBitmap(_BMP, New Rectangle(0, 0, Ctl.Width, Ctl.Height))
                 Filename = SaveDLG.FileName
                 _BMP.Save(Filename, Imaging.ImageFormat.Bmp)
+                _BMP.Dispose()
                 IsSaved = True
             End If
+            SaveDLG.Dispose()
         Catch ex As Exception
             MsgBox(ex.Message, MsgBoxStyle.Critical)
         End Try
@@ -41,6 +43,7 @@ Public Class CImageManipulation
         objImage = System.Drawing.Graphics.FromImage(objNewImage)
 
         objImage.DrawImage(objBmp, 0, 0, objNewImage.Width, objNewImage.Height)
+        objImage.Dispose() : objBmp.Dispose()
 
         Return objNewImage
     End Function
@@ -67,10 +70,14 @@ Public Class CImageManipulation
                 If IsScalingImage = False Then
                     Img = Bitmap.FromFile(filename)
                 Else
-                    Img = ImageScale(Image.FromFile(filename), ScalingFactor)
+                    Using Source As Image = Image.FromFile(filename)
+                        Img = ImageScale(Source, ScalingFactor)
+                    End Using
                 End If
                 If Img.Width > MaxWidth Then MaxWidth = Img.Width
                 MaxHeight += Img.Height
+                ' Each image is let go once read, so its file is not held open.
+                Img.Dispose()
                 arr.Add(filename)
             Next
         Catch ex As Exception
@@ -91,13 +98,16 @@ Public Class CImageManipulation
                 If IsScalingImage = False Then
                     Img = Bitmap.FromFile(arr(Ctr))
                 Else
-                    Img = ImageScale(Image.FromFile(arr(Ctr)), ScalingFactor)
+                    Using Source As Image = Image.FromFile(arr(Ctr))
+                        Img = ImageScale(Source, ScalingFactor)
+                    End Using
                 End If
 
                 ' "Right" puts each image against the right edge, e.g. 300 - 200 = 100. Any other
                 ' value aligns it left.
                 gr.DrawImage(Img, IIf(ImageAlignment = "Right", MaxWidth - Img.Width, 0), yHeight)
                 yHeight += Img.Height
+                Img.Dispose()
             Next
 
             CInputOutput.DeleteTempFiles()
