@@ -120,13 +120,16 @@ Public Class FormPrintMenu1
             End If
 
             ' Table and grid print landscape with fixed Arial 8 fonts; text prints portrait with
-            ' the constructor's font.
+            ' the constructor's font. The header font replaced here is UCPrint's own or one made
+            ' by an earlier call, and the data font is made once.
+            _UC.FontHeader.Dispose()
             If Not IsPrintTextData Then
                 ' Menampilkan dpt dilakukan berdasarkan datasource
                 '   landscape diaktifkan (dibalik).
                 '   dan fontnya disekecilkan
                 _UC.PrintDocument1.DefaultPageSettings.Landscape = True
-                _UC.FontData = New Font("Arial", 8)
+                If FontData Is Nothing Then FontData = New Font("Arial", 8)
+                _UC.FontData = FontData
                 _UC.FontHeader = New Font("Arial", 8, FontStyle.Bold)
             Else
                 ' Menampilkan dpt dilakukan langsung
