@@ -24,6 +24,8 @@ Public Class PrintExportTests
 
         Public Overrides Sub OnEndPage(ByVal document As Printing.PrintDocument, ByVal e As Printing.PrintPageEventArgs)
             Cancelled.Add(e.Cancel)
+            ' A run that would never end is stopped here (Mono then ends the print).
+            If Cancelled.Count = 50 Then e.Cancel = True
             MyBase.OnEndPage(document, e)
         End Sub
     End Class
@@ -32,12 +34,12 @@ Public Class PrintExportTests
     ''' Opens the print dialog for a grid (or a text) over a window of its own, as the row menus and
     ''' text panels do.
     ''' </summary>
-    Private Function OpenPrintMenu(ByVal Data As Object) As UCPrint
+    Private Function OpenPrintMenu(ByVal Data As Object, Optional ByVal Delimiter As String = vbCrLf) As UCPrint
         Dim Host As New Form
         Host.Show()
         If TypeOf Data Is DataGridView Then Host.Controls.Add(Data)
         Dim Menu As FormPrintMenu1
-        If TypeOf Data Is String Then Menu = New FormPrintMenu1(Host, CStr(Data), "Daftar") Else Menu = New FormPrintMenu1(Host, CType(Data, DataGridView), "Daftar")
+        If TypeOf Data Is String Then Menu = New FormPrintMenu1(Host, CStr(Data), "Daftar", Delimiter) Else Menu = New FormPrintMenu1(Host, CType(Data, DataGridView), "Daftar")
         Menu.Show()
         Pump()
         Return Menu.pnPrint.Controls(0)
@@ -116,6 +118,13 @@ Public Class PrintExportTests
         Assert.Single(Print(UC).GetPreviewPageInfo)
         Assert.Empty(Messages)
         Assert.True(IsDBNull(Table.Rows(0)("Nomor")) And IsDBNull(Table.Rows(1)("Nama")))
+    End Sub
+
+    <Fact>
+    Public Sub TextOfSingleLinesLongerThanAPagePrintsOnSeveralPages()
+        ' Split as the text panels do, at blank lines.
+        Dim UC As UCPrint = OpenPrintMenu(String.Join(vbLf, Enumerable.Range(1, 200).Select(Function(i) "Baris nomor " & i)), vbLf & vbLf)
+        Assert.InRange(Print(UC).GetPreviewPageInfo.Length, 2, 10)
     End Sub
 
     <Fact>

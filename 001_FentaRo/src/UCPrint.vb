@@ -263,6 +263,8 @@ Public Class UCPrint
         If Not IsPrintTextData Then
             'Memberikan jumlah kolom dan baris yang ada pada DataGridView
             NumberOfRow = DGV.RowCount 'DGV.Rows.Count
+            ' The new-row placeholder of a grid that lets users add rows holds no data.
+            If DGV.NewRowIndex >= 0 Then NumberOfRow -= 1
             NumberOfColumn = DGV.ColumnCount 'DGV.Columns.Count
             iUnvisCol = 0
 
@@ -569,6 +571,15 @@ Public Class UCPrint
                 ' The page is full once the gathered lines reach the height between the top and
                 ' bottom positions, less the title space.
                 If TextRenderer.MeasureText(TempText, FontData).Height >= PositionMarginBottom - PositionMarginTop - MarginTopAddedForTitle Then
+                    ' A first piece taller than the page (lines with single breaks) gives the page its
+                    ' lines that fit and keeps the rest; else no page would take any of it.
+                    If i = 0 Then
+                        Dim Cut As Integer = -1, NextCut As Integer = ar(0).IndexOf(vbLf)
+                        Do While NextCut > 0 AndAlso TextRenderer.MeasureText(ar(0).Substring(0, NextCut), FontData).Height < PositionMarginBottom - PositionMarginTop - MarginTopAddedForTitle
+                            Cut = NextCut : NextCut = ar(0).IndexOf(vbLf, Cut + 1)
+                        Loop
+                        If Cut > 0 Then AddingText.Append(ar(0).Substring(0, Cut)) : ar(0) = ar(0).Substring(Cut + 1)
+                    End If
                     g.DrawString(AddingText.ToString, FontData, Brushes.Black, PositionMarginLeft, PositionMarginTop)
 
                     ' Save Balance Text to Texts
