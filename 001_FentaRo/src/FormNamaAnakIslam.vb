@@ -14,10 +14,14 @@ Public Class FormNamaAnakIslam
     End Sub
 
     ''' <summary>
-    ''' A disabled child is enabled only long enough to bring it to the front, then disabled again;
-    ''' an enabled child is activated instead.
+    ''' The calling window is enabled again. A disabled child is enabled only long enough to bring
+    ''' it to the front, then disabled again; an enabled child is activated instead.
     ''' </summary>
     Private Sub FormNamaAnakIslam_FormClosing(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosingEventArgs) Handles Me.FormClosing
+        If CallerForm IsNot Nothing Then
+            CallerForm.Enabled = True
+            CallerForm.BringToFront()
+        End If
         If ChildForm IsNot Nothing Then
             If (ChildForm.Enabled = False) Then
                 ChildForm.Enabled = True
