@@ -44,12 +44,17 @@ Public Class FormSelectColumnForGraphics
         Dim Column1 As String = Me.cbbColumn1.Text
         Dim Column2 As String = Me.cbbColumn2.Text
 
-        ' Type detection reads row 0, so an empty grid makes OK do nothing.
-        If Me.DGV.RowCount <= 0 Then Exit Sub
+        ' Type detection reads row 0, so an empty grid, or one showing only its new-row
+        ' placeholder, makes OK do nothing.
+        If Me.DGV.RowCount <= 0 OrElse Me.DGV.Rows(0).IsNewRow Then Exit Sub
+        ' The combos list header texts, so each cell is read from the visible column with that
+        ' header.
+        Dim Index1 As Integer = Me.DGV.Columns.Cast(Of DataGridViewColumn).First(Function(c) c.Visible AndAlso c.HeaderText = Column1).Index
+        Dim Index2 As Integer = Me.DGV.Columns.Cast(Of DataGridViewColumn).First(Function(c) c.Visible AndAlso c.HeaderText = Column2).Index
         ' Only the first row's value is tested, and that type is applied to every row of the
-        ' column.
-        Dim Column1Type As ColumnType = FindColType(Me.DGV.Rows(0).Cells(Column1).Value)
-        Dim Column2Type As ColumnType = FindColType(Me.DGV.Rows(0).Cells(Column2).Value)
+        ' column. An empty cell (Nothing or DBNull) is read as "".
+        Dim Column1Type As ColumnType = FindColType(Me.DGV.Rows(0).Cells(Index1).Value & "")
+        Dim Column2Type As ColumnType = FindColType(Me.DGV.Rows(0).Cells(Index2).Value & "")
 
         Dim NewTab As New DataTable
         ' Columns added without a type hold strings.
@@ -59,9 +64,11 @@ Public Class FormSelectColumnForGraphics
         Dim ARow As DataRow = Nothing
         Dim ValueColumn1, ValueColumn2 As String
         For i As Integer = 0 To Me.DGV.RowCount - 1
+            ' The new-row placeholder, always last, holds no data.
+            If Me.DGV.Rows(i).IsNewRow Then Exit For
             ARow = NewTab.NewRow()
-            ValueColumn1 = Me.DGV.Rows(i).Cells(Column1).Value
-            ValueColumn2 = Me.DGV.Rows(i).Cells(Column2).Value
+            ValueColumn1 = Me.DGV.Rows(i).Cells(Index1).Value & ""
+            ValueColumn2 = Me.DGV.Rows(i).Cells(Index2).Value & ""
             ValueColumn1 = FixValue(Column1Type, ValueColumn1)
             ValueColumn2 = FixValue(Column2Type, ValueColumn2)
             ARow(0) = ValueColumn1
