@@ -69,6 +69,12 @@ Private Sub Load_TextData()
     Dim sql As String = "SELECT Penjelasan FROM BibleKamus WHERE Entri='" & Word.Replace("'", "''") & "'"
     Dim TextContent As String = CCommand.ExecScalar(sql, "")
 
+    ' The previous entry's text control and its font are disposed.
+    For Each Old As Control In Me.pnContain1.Controls.Cast(Of Control).ToList()
+        Dim OldFont As Font = Old.Font
+        Old.Dispose()
+        OldFont.Dispose()
+    Next
     Me.pnContain1.Controls.Clear()
     Dim RTF As New UCRichText(vbLf & vbLf, False, Nothing, "", Nothing, AddressOf Me.SetChildForm)
     RTF.Dock = DockStyle.Fill

@@ -187,6 +187,8 @@ Public Class FormBibleList
                 SB.Append(Temp_DataTable.Rows(i).Item(0) & vbLf & vbLf)
             Next
 
+            ' The previous text control is disposed; its font, FontCurrentTextData, is kept.
+            If Me.UCRTB IsNot Nothing Then Me.UCRTB.Dispose()
             Me.pnContent1.Controls.Clear()
 
             ' A new control is built on every reload. Its font is taken from FontCurrentTextData
@@ -219,8 +221,8 @@ Public Class FormBibleList
             Me.ScalingFactor = Me.ScalingFactor - 0.2
         End If
 
-        ' When the new factor is 0.2 or less, 0.2 is added back and the font is left unchanged.
-        If Me.ScalingFactor <= 0.2 Then
+        ' Below 0, the starting size, 0.2 is added back and the font is left unchanged.
+        If Me.ScalingFactor < 0 Then
             Me.ScalingFactor = Me.ScalingFactor + 0.2
             Exit Sub
         End If

@@ -127,6 +127,7 @@ Public Class FormBrushesDialog
             g.Dispose()
 
         Next
+        bf.Dispose()
 
     End Sub
 
