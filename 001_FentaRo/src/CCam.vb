@@ -289,6 +289,8 @@ Public Class CCam
     Private Function setCam() As Boolean
         ' First connect to the video device
         If SendMessage(hHwnd, WM_CAP_DRIVER_CONNECT, CShort(iDevice), CStr(0)) = 1 Then
+            ' Register the frame callback, which raises Refreshed for each frame
+            SendMessage2(New IntPtr(hHwnd), CInt(WM_CAP_SET_CALLBACK_FRAME), IntPtr.Zero, delCallBack)
             ' Set the preview scale
             SendMessage(hHwnd, WM_CAP_SET_SCALE, CShort(1), CStr(0))
             'Set the preview rate (ms)
@@ -309,24 +311,24 @@ Public Class CCam
     ' Pops up a Dialog Box allowing the user to set the 
     ' video capture format (size)
     Public Sub ConfigFormat()
-        ' Leaves the driver disconnected and iRunning False, so resetCam will not restart the
-        ' preview after the dialog.
-        closeCam()
+        ' The dialog needs the connected driver. Afterwards the driver is left disconnected and
+        ' iRunning False, so resetCam will not restart the preview.
         SendMessage(hHwnd, WM_CAP_DLG_VIDEOFORMAT, CShort(0), CStr(0))
+        closeCam()
     End Sub
 
     ' Pops up a dialog box allowing the user to pick the 
     ' capture device if there is more than one to choose from
     Public Sub ConfigDevice()
-        closeCam()
         SendMessage(hHwnd, WM_CAP_DLG_VIDEOSOURCE, CShort(0), CStr(0))
+        closeCam()
     End Sub
 
     ' Dispays a dialog box allowing the user to control attributes of 
     ' the video image (contrast, hue, brightness, etc...)
     Public Sub ConfigDisplay()
-        closeCam()
         SendMessage(hHwnd, WM_CAP_DLG_VIDEODISPLAY, CShort(0), CStr(0))
+        closeCam()
     End Sub
 
     Public Sub CopyToClipboard(ByVal parentH As Integer)
@@ -374,10 +376,11 @@ Public Class CCam
             BitBlt(hDestDC, 0, 0, CInt(rect.Width), CInt(rect.Height), hSourceDC, CInt(rect.X), CInt(rect.Y), &HCC0020)
 
 
-            copyFrame = DirectCast(bmp.Clone(), System.Drawing.Bitmap)
-
+            ' The DCs are released first: the blitted pixels reach bmp only then.
             grSource.ReleaseHdc(hSourceDC)
             grDest.ReleaseHdc(hDestDC)
+
+            copyFrame = DirectCast(bmp.Clone(), System.Drawing.Bitmap)
 
             grSource.Dispose()
             grDest.Dispose()
@@ -410,15 +413,15 @@ Public Class CCam
         Try
             BitBlt(hDestDC, 0, 0, CInt(rect.Width), CInt(rect.Height), _
                 hSourceDC, CInt(rect.X), CInt(rect.Y), &HCC0020)
-            ' On an exception the message is shown and Nothing is returned; the DCs are released
-            ' and the Graphics disposed either way.
+            ' The DCs are released before the clone: the blitted pixels reach bmp only then. On an
+            ' exception the message is shown and Nothing is returned; the Graphics are disposed
+            ' either way, which releases a DC still held.
+            grSource.ReleaseHdc(hSourceDC)
+            grDest.ReleaseHdc(hDestDC)
             CreateBitmap = DirectCast(bmp.Clone(), System.Drawing.Bitmap)
         Catch e As Exception
             MsgBox(e.Message, MsgBoxStyle.Critical)
         Finally
-
-            grSource.ReleaseHdc(hSourceDC)
-            grDest.ReleaseHdc(hDestDC)
 
             grSource.Dispose()
             grDest.Dispose()
@@ -521,13 +524,13 @@ Public Class CCam
                 xPositionTravel += CInt(srcWidth)
             Next
 
+            ' As in CreateBitmap, the DCs are released before the clone.
+            grSource.ReleaseHdc(hSourceDC)
+            grDest.ReleaseHdc(hDestDC)
             CreateBitmapFromScrollingPanel = DirectCast(bmp.Clone(), System.Drawing.Bitmap)
         Catch e As Exception
             MsgBox(e.Message, MsgBoxStyle.Critical)
         Finally
-
-            grSource.ReleaseHdc(hSourceDC)
-            grDest.ReleaseHdc(hDestDC)
 
             grSource.Dispose()
             grDest.Dispose()
@@ -535,6 +538,7 @@ Public Class CCam
         End Try
         src.AutoScroll = True
         src.VerticalScroll.Value = tmpScrollY
+        src.HorizontalScroll.Value = tmpScrollX
         src.AutoScroll = False
         src.AutoScroll = True
     End Function
@@ -559,13 +563,13 @@ Public Class CCam
         Try
             BitBlt(hDestDC, 0, 0, CInt(rect.Width), CInt(rect.Height), _
                 hSourceDC, CInt(rect.X), CInt(rect.Y), &HCC0020)
+            ' As in the Control overload, the DCs are released before the clone.
+            srcPic.ReleaseHdc(hSourceDC)
+            grDest.ReleaseHdc(hDestDC)
             CreateBitmap = DirectCast(bmp.Clone(), System.Drawing.Bitmap)
         Catch e As Exception
             MsgBox(e.Message, MsgBoxStyle.Critical)
         Finally
-
-            srcPic.ReleaseHdc(hSourceDC)
-            grDest.ReleaseHdc(hDestDC)
 
             ' This disposes the Graphics the caller passed in, so the caller must not use srcPic
             ' afterwards or dispose it again.
@@ -591,8 +595,9 @@ Public Class CCam
             ' entry's position in the list equals the driver index, which iDevice takes as a
             ' string.
             lc = capGetDriverDescriptionA(wIndex, lpszName, 100, lpszVer, 100)
-            ' Trim strips the space padding of the 100-character buffer.
-            If lc Then LoadDeviceList.Add(Trim(lpszName))
+            ' The name ends at its null terminator, past which the reused buffer keeps the rest of
+            ' a longer earlier name; Trim strips the space padding of the 100-character buffer.
+            If lc Then LoadDeviceList.Add(Trim(lpszName.Split(Chr(0))(0)))
             wIndex += CShort(1)
         Loop Until lc = False
     End Function
