@@ -114,6 +114,46 @@ Public Class AlquranTests
     End Sub
 
     <Fact>
+    Public Sub SaveStoresAPlainTranslationWithoutTheHeadingAndTheAyatNumber()
+        Dim F As FormAlquranList = OpenAlquran()
+        F.cbbTypeTerjemah.SelectedIndex = 1
+        AnsweringYes = True
+        Try
+            Click(F.btSave)
+            Pump(300)
+        Finally
+            AnsweringYes = False
+        End Try
+        Assert.Contains("Data Telah Di-Update", Messages)
+        Assert.Equal("In the name of Allah", Db.Scalar("SELECT IsiTerjemah FROM SuratTerjemah WHERE IDTypeTerjemah=2 AND IDSurat=1 AND Ayat=1"))
+    End Sub
+
+    <Fact>
+    Public Sub AnEmptyGridLeavesViewAyatPageBahasaLastAndPlayMurotalWithoutEffect()
+        Dim F As FormAlquranList = OpenAlquran()
+        F.txtNamaSurat.Text = "tidak ada"
+        Assert.Equal(0, F.DGV.Rows.Count)
+        F.cbbTampilanSurat.SelectedIndex = 0
+        F.cbbAyat.SelectedIndex = 2
+        F.nudPageSplit.Value = 3
+        F.cbbTypeTerjemah.SelectedIndex = 1
+        Click(F.btLast)
+        Click(F.btPlayMurotal)
+        Assert.Empty(Application.OpenForms.OfType(Of FormPlayMP3))
+    End Sub
+
+    <Fact>
+    Public Sub TranslationPaneExportsUnderItsOwnTitle()
+        Dim F As FormAlquranList = OpenAlquran()
+        DirectCast(Field(F, "_UCTerjemah"), UCRichText).ExportToolStripMenuItem.PerformClick()
+        Dim Exports As FormExports = OpenForm(Of FormExports)()
+        Exports.cbbExportType.SelectedIndex = 1
+        Click(Exports.btOK)
+        Dim Document As RichTextBox = Application.OpenForms.Cast(Of Form).Last(Function(w) w.Text = "Document").Controls(0)
+        Assert.Equal("Terjemah Surat Al-Fatihah", Document.Lines(0))
+    End Sub
+
+    <Fact>
     Public Sub FindTextSearchesAllSurahsOrTheChosenOne()
         Dim F As FormAlquranList = OpenAlquran()
         InputAnswer = "terjemah"

@@ -18,6 +18,10 @@ Public Module UI
     ''' False while a test answers the message boxes and dialogs itself.
     ''' </summary>
     Public ClosingDialogs As Boolean = True
+    ''' <summary>
+    ''' True while the closer answers a question box with Yes.
+    ''' </summary>
+    Public AnsweringYes As Boolean = False
     Private ReadOnly Closer As New Threading.Timer(AddressOf CloseMessageBoxes, Nothing, 0, 50)
 
     ''' <summary>
@@ -32,7 +36,8 @@ Public Module UI
                     SyncLock Messages
                         Messages.Add(F.GetType.GetField("msgbox_text", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).GetValue(F))
                     End SyncLock
-                    F.BeginInvoke(New MethodInvoker(AddressOf F.Close))
+                    Dim Yes As Button = F.Controls.OfType(Of Button).FirstOrDefault(Function(B) AnsweringYes And B.Text.Replace("&", "") = "Yes")
+                    F.BeginInvoke(If(Yes Is Nothing, New MethodInvoker(AddressOf F.Close), New MethodInvoker(AddressOf Yes.PerformClick)))
                 ElseIf TypeOf F Is PrintPreviewDialog AndAlso F.IsHandleCreated AndAlso F.Tag Is Nothing Then
                     F.Tag = "previewed"
                     SyncLock Messages

@@ -32,6 +32,7 @@ Public Class UCRichText
         Me.IsDrawLink = IsDrawLink
         Me.AcceptTextData = AcceptorTextData
         Me.SearchText = SearchText
+        Me.TitleText = TitleText
         Me.AcceptorChildForm = vAcceptorChildForm
     End Sub
 

@@ -1159,10 +1159,11 @@ Public Class FormAlquranList
     End Sub
     ''' <summary>
     ''' The common re-render entry for ayat, page, display and page-size changes. "(Semua)" at index
-    ''' 0 swaps the previous and next buttons for the page links. Assumes a grid row is selected.
+    ''' 0 swaps the previous and next buttons for the page links. Without a selected grid row, as
+    ''' when the name filter matches nothing, nothing is rendered.
     ''' </summary>
     Private Sub Load_SuratData()
-        If IsFormAlreadyLoad = False Then
+        If IsFormAlreadyLoad = False Or DGV.SelectedRows.Count = 0 Then
             Exit Sub
         End If
 
@@ -1286,6 +1287,9 @@ Public Class FormAlquranList
         End If
     End Sub
     Private Sub btLast_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btLast.Click
+        If DGV.SelectedRows.Count = 0 Then
+            Exit Sub
+        End If
         Dim i As Integer = DGV.SelectedRows(0).Index
         Dim NomorSurat As Integer = DGV.Rows(i).Cells(0).Value
         ' An index equal to the ayat count selects the last ayat.
@@ -1344,7 +1348,7 @@ Public Class FormAlquranList
     ''' below repeats Load_Surat's computation and must stay in step with it.
     ''' </summary>
     Private Sub cbbTypeTerjemah_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cbbTypeTerjemah.SelectedIndexChanged
-        If IsFormAlreadyLoad = False Then
+        If IsFormAlreadyLoad = False Or DGV.SelectedRows.Count = 0 Then
             Exit Sub
         End If
         '*******************************************************************************************
@@ -1391,7 +1395,7 @@ Public Class FormAlquranList
         ChildForm = f
     End Sub
     Private Sub llbMuqadimah_LinkClicked(ByVal sender As System.Object, ByVal e As System.Windows.Forms.LinkLabelLinkClickedEventArgs) Handles llbMuqadimah.LinkClicked
-        If IsFormAlreadyLoad = False Then
+        If IsFormAlreadyLoad = False Or DGV.SelectedRows.Count = 0 Then
             Exit Sub
         End If
 
@@ -1400,7 +1404,7 @@ Public Class FormAlquranList
         Load_Muqadimah(NomorSurat)
     End Sub
     Private Sub llbPenutup_LinkClicked(ByVal sender As System.Object, ByVal e As System.Windows.Forms.LinkLabelLinkClickedEventArgs) Handles llbPenutup.LinkClicked
-        If IsFormAlreadyLoad = False Then
+        If IsFormAlreadyLoad = False Or DGV.SelectedRows.Count = 0 Then
             Exit Sub
         End If
 
@@ -1480,10 +1484,13 @@ Public Class FormAlquranList
         Do_FindText()
     End Sub
     ''' <summary>
-    ''' Assumes a grid row is selected. The grid double-click and both Play Murotal commands come
+    ''' Needs a selected grid row. The grid double-click and both Play Murotal commands come
     ''' through here.
     ''' </summary>
     Private Sub Do_PlayMP3()
+        If DGV.SelectedRows.Count = 0 Then
+            Exit Sub
+        End If
         Dim i As Integer = DGV.SelectedRows(0).Index
         Dim NomorSurat As Integer = DGV.Rows(i).Cells(0).Value
         PlayMP3(NomorSurat)
@@ -1551,8 +1558,10 @@ Public Class FormAlquranList
     End Sub
     ''' <summary>
     ''' Saves a single ayat only. Index 0 "(Semua)" is refused, and SelectedIndex is the ayat
-    ''' number. The Rtf property is stored, not Text. An existing row for the same type, surah and
-    ''' ayat is updated through its IDSuratTerjemah; otherwise a new row is inserted.
+    ''' number. An RTF type stores the Rtf property; a plain-text type stores the ayat's text alone,
+    ''' without the heading line and the "n. " prefix that Load_Terjemah shows. An existing row for
+    ''' the same type, surah and ayat is updated through its IDSuratTerjemah; otherwise a new row is
+    ''' inserted.
     ''' </summary>
     Private Sub Do_Save()
         Try
@@ -1585,7 +1594,13 @@ Public Class FormAlquranList
                 arr.Add("IDTypeTerjemah", IDTypeTerjemah)
                 arr.Add("IDSurat", IDSurat)
                 arr.Add("Ayat", Ayat)
-                arr.Add("IsiTerjemah", _UCTerjemah.txtContent.Rtf)
+                If CType(cbbTypeTerjemah.DataSource, DataTable).Rows(IDTypeTerjemah - 1).Item("IsRTFData") = True Then
+                    arr.Add("IsiTerjemah", _UCTerjemah.txtContent.Rtf)
+                Else
+                    ' The text after the heading line and its blank lines, less the "n. " prefix.
+                    Dim Isi As String = Split(_UCTerjemah.txtContent.Text.Replace(vbCr, ""), vbLf & vbLf & vbLf, 2)(1)
+                    arr.Add("IsiTerjemah", Isi.Substring(Len(Ayat & ". ")).TrimEnd(CChar(vbLf)))
+                End If
                 ' A Nothing result also equals "" in Visual Basic, so a missing row leads to an
                 ' insert.
                 If Val = "" Then
