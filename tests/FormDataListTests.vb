@@ -208,6 +208,19 @@ Public Class FormDataListTests
     End Sub
 
     <Fact>
+    Public Sub FindTextLinksTheOtherChaptersWhenOneTitleRunsOverTwoLines()
+        Insert("Hadist")
+        Db.Exec("UPDATE HadistBab SET HadistBabTitle = ?p0 WHERE IDHadistBab = 11", "Niat" & vbLf & "dan Ikhlas")
+        Dim F As FormDataList = Open()
+        InputAnswer = "niat"
+        Click(F.btFindText)
+        Pump(300)
+        Dim Box As RichTextBox = Panel(OpenForm(Of FormResultSearchText)()).txtContent
+        Click(Box.Controls.OfType(Of LinkLabel).First(Function(L) L.Text = "Sabar"))
+        Assert.StartsWith("Sabar itu cahaya", OpenForm(Of FormShowText)()._UC.txtContent.Text)
+    End Sub
+
+    <Fact>
     Public Sub FindTextOfOneChapterShowsItsTextWithTheWordMarkedAndCounted()
         Insert("Hadist")
         Dim F As FormDataList = Open()

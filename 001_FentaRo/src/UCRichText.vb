@@ -79,7 +79,9 @@ Public Class UCRichText
     Private Sub UCRichText_Load(sender As Object, e As EventArgs) Handles MyBase.Load
         ' The numbers are drawn once on load, and the Paint and VScroll handlers redraw them
         ' afterwards.
-        DrawRichTextBoxLineNumbers(pbNumber.CreateGraphics)
+        Using g As Graphics = pbNumber.CreateGraphics
+            DrawRichTextBoxLineNumbers(g)
+        End Using
         OriginalTextColor = txtContent.ForeColor
         IsFormAlreadyLoad = True
     End Sub
@@ -134,8 +136,11 @@ Public Class UCRichText
     End Sub
 
     Private Sub DrawLink(ByVal FirstLine As Integer, ByVal FirstIndex As Integer)
-        ' Labels from the previous draw are removed first, because this runs on every paint of the
-        ' number panel.
+        ' Labels from the previous draw are disposed and removed first, because this runs on every
+        ' paint of the number panel.
+        For Each OldLabel As LinkLabel In txtContent.Controls.OfType(Of LinkLabel).ToArray()
+            OldLabel.Dispose()
+        Next
         txtContent.Controls.Clear()
         txtContent.Refresh()
         Dim vFont As Font = txtContent.Font
@@ -207,7 +212,9 @@ Public Class UCRichText
             Dim FontStyle As Font = txtContent.Font
             Dim currentLengthText As Integer = 0
             For NomorLine As Integer = 0 To txtContent.Lines.Length - 1
-                If txtContent.Lines(NomorLine).Contains(_strMarkedLink) Then
+                ' A marker counts only with its closing "#" on the same line; a line whose marker
+                ' is not closed there gets the entries of a line without a link.
+                If System.Text.RegularExpressions.Regex.IsMatch(txtContent.Lines(NomorLine), _strMarkedLink & ".*#") Then
                     Dim MarkedLinkData As String = Nothing
                     Dim GabunganKata As String = Nothing
                     Dim MarkedLinkStartIndex As Integer = txtContent.Lines(NomorLine).IndexOf(_strMarkedLink)
@@ -215,8 +222,6 @@ Public Class UCRichText
                         GabunganKata &= txtContent.Lines(NomorLine).Chars(i)
                     Next
                     Dim j As Integer = MarkedLinkStartIndex + 1
-                    ' If the closing "#" is missing, Chars throws past the line end and the Catch
-                    ' below reports it in a message box.
                     Do While txtContent.Lines(NomorLine).Chars(j) <> "#"
                         MarkedLinkData &= txtContent.Lines(NomorLine).Chars(j)
                         j += 1
