@@ -156,6 +156,24 @@ Public Class AnalisaTests
     End Sub
 
     <Fact>
+    Public Sub ChartKeepsTheDataXFontChosenFromItsMenu()
+        Dim F As FormAnalisa = OpenAnalisa()
+        Dim Width As Integer = F.pnGraphic.Controls(0).BackgroundImage.Width
+        Dim T As New Timer With {.Interval = 100}
+        AddHandler T.Tick, Sub()
+                               For Each D As Form In Application.OpenForms.Cast(Of Form).Where(Function(x) x.Modal).ToList()
+                                   T.Stop()
+                                   D.Controls.OfType(Of ListBox).First(Function(L) L.Items.Contains("72")).SelectedItem = "72"
+                                   D.Controls.OfType(Of Button).First(Function(B) B.Text = "OK").PerformClick()
+                               Next
+                           End Sub
+        T.Start()
+        F.FontToolStripMenuItem3.PerformClick()
+        T.Dispose()
+        Assert.True(F.pnGraphic.Controls(0).BackgroundImage.Width > 2 * Width)
+    End Sub
+
+    <Fact>
     Public Sub TextPanelFollowsAutoHighlightZoomCopyAndFind()
         Dim F As FormAnalisa = OpenAnalisa()
         F.cbAutoHighlight.Checked = False

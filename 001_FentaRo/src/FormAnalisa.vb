@@ -27,6 +27,9 @@ Public Class FormAnalisa
 
     'GRAPIX
     Private GraphicFontDataX As New Font("Arial", 20)
+    ' The analysis whose default GraphicFontDataX was last given; a font chosen from the graph menu
+    ' stays until the analysis changes.
+    Private GraphicFontDataXAnalisa As String = Nothing
     Private GraphicFontDataY As New Font("Arial", 6)
     Private GraphicFontLegendX As New Font("Arial", 10)
     Private GraphicFontLegendY As New Font("Arial", 10)
@@ -42,6 +45,7 @@ Public Class FormAnalisa
     Private GraphicBarWidth As Single = 10.0F
     Private GraphicBarColor As Brush = Brushes.Navy
     Private CurrentGraphicBitmap As Bitmap = Nothing
+    Private CurrentGraphicPanel As Panel = Nothing
 
     Public Sub New(ByVal _CallerForm As Form, _
                    ByVal SelectedSurahID As Integer)
@@ -339,14 +343,17 @@ Public Class FormAnalisa
         pnGraphic.Controls.Clear()
 
         'CEK
-        Select Case cbbAnalisa.Text
-            Case "Distribusi Huruf Hijaiyah"
-                ' This runs on every redraw, so GraphicFontDataX is replaced by the mode's default
-                ' each time before any measuring.
-                GraphicFontDataX = New Font("Times New Roman", 20)
-            Case "Analisa Distribusi Kata"
-                GraphicFontDataX = New Font("Arial", 10)
-        End Select
+        ' GraphicFontDataX gets the mode's default only when the mode changes, before any
+        ' measuring, so later redraws keep a font chosen from the graph menu.
+        If GraphicFontDataXAnalisa <> cbbAnalisa.Text Then
+            GraphicFontDataXAnalisa = cbbAnalisa.Text
+            Select Case cbbAnalisa.Text
+                Case "Distribusi Huruf Hijaiyah"
+                    GraphicFontDataX = New Font("Times New Roman", 20)
+                Case "Analisa Distribusi Kata"
+                    GraphicFontDataX = New Font("Arial", 10)
+            End Select
+        End If
 
 
         Dim PinggirKiri As Single = 5.0F
@@ -427,6 +434,9 @@ Public Class FormAnalisa
                 Exit Sub
             End If
         End If
+        ' The previous graph's panel and bitmap, already taken off pnGraphic, are released.
+        If CurrentGraphicPanel IsNot Nothing Then CurrentGraphicPanel.Dispose()
+        If CurrentGraphicBitmap IsNot Nothing Then CurrentGraphicBitmap.Dispose()
         CurrentGraphicBitmap = New Bitmap(LengthX, LengthY)
         Dim gCU As Graphics = Graphics.FromImage(CurrentGraphicBitmap)
 
@@ -478,10 +488,12 @@ Public Class FormAnalisa
             gCU.DrawString(dt.Rows(i).Item(1), GraphicFontDataY, GraphicTextColorValueY, xgb + GraphicBarWidth / 2, yBot - hgb, sFormatSYLeft)
             xgb += MaxWBot + PiceLine
         Next
+        gCU.Dispose()
 
         ' The bitmap becomes the background of a child panel sized to match it, so the AutoScroll
         ' pnGraphic can scroll a wide graph. CurrentGraphicBitmap is kept for Save To Image.
         Dim pn As New Panel
+        CurrentGraphicPanel = pn
         pn.Parent = pnGraphic
         pn.Width = CurrentGraphicBitmap.Width
         pn.Height = CurrentGraphicBitmap.Height
@@ -686,10 +698,15 @@ Public Class FormAnalisa
     End Sub
 
     ''' <summary>
-    ''' Redraws from dtGraphic using the letter-analysis axis titles; the style menu items use this.
+    ''' Redraws from dtGraphic with the axis titles of the current analysis; the style menu items use
+    ''' this.
     ''' </summary>
     Private Sub Load_Graphic()
-        Load_Graphic(cbbAnalisa.Text, "Karakter", "Jumlah Huruf", dtGraphic)
+        If cbbAnalisa.Text = "Analisa Distribusi Kata" Then
+            Load_Graphic("Distribusi Kata Pada AlQuran", "Kata", "Jumlah", dtGraphic)
+        Else
+            Load_Graphic(cbbAnalisa.Text, "Karakter", "Jumlah Huruf", dtGraphic)
+        End If
     End Sub
     Private Sub LineColorToolStripMenuItem1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles LineColorToolStripMenuItem1.Click
 
