@@ -136,11 +136,8 @@ Public Class UCRichText
     End Sub
 
     Private Sub DrawLink(ByVal FirstLine As Integer, ByVal FirstIndex As Integer)
-        ' Labels from the previous draw are disposed and removed first, because this runs on every
-        ' paint of the number panel.
-        For Each OldLabel As LinkLabel In txtContent.Controls.OfType(Of LinkLabel).ToArray()
-            OldLabel.Dispose()
-        Next
+        ' Labels from the previous draw are removed first, because this runs on every paint of the
+        ' number panel.
         txtContent.Controls.Clear()
         txtContent.Refresh()
         Dim vFont As Font = txtContent.Font
