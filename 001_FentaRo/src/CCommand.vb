@@ -1243,6 +1243,20 @@ Public Class CCommand
     End Function
 
     ''' <summary>
+    ''' A connection of the provider that CConnection.ServerType picks, as in the other members.
+    ''' </summary>
+    Private Shared Function NewConnection(ByVal ConnectionString As String) As Common.DbConnection
+        Select Case CConnection.ServerType
+            Case CConnection.EServerType.MYSQL
+                Return New MySqlConnection(ConnectionString)
+            Case CConnection.EServerType.SQL2000, CConnection.EServerType.SQL2005
+                Return New SqlConnection(ConnectionString)
+            Case Else
+                Return New OleDbConnection(ConnectionString)
+        End Select
+    End Function
+
+    ''' <summary>
     ''' Untuk baca BLOB data ke BYTE array from ADODB BLOB / OLEObjecdt BLOB
     ''' </summary>
     ''' <param name="SqlSelectQuery"></param>
@@ -1251,16 +1265,7 @@ Public Class CCommand
     Overloads Shared Function BlobToByte(ByVal SqlSelectQuery As String) As Byte()
         ' Se puede cambiar la cadena de conexión, uso de otros proveedores
         Dim sConexion As String = CConnection.ConnectionString
-        ' CConnection.ServerType picks the provider, as in the other members.
-        Dim oConexion As Common.DbConnection
-        Select Case CConnection.ServerType
-            Case CConnection.EServerType.MYSQL
-                oConexion = New MySqlConnection(sConexion)
-            Case CConnection.EServerType.SQL2000, CConnection.EServerType.SQL2005
-                oConexion = New SqlConnection(sConexion)
-            Case Else
-                oConexion = New OleDbConnection(sConexion)
-        End Select
+        Dim oConexion As Common.DbConnection = NewConnection(sConexion)
 
         ' Objeto Comando para leer los datos
         ', nuevamente el provider es el responsable del formato 
@@ -1642,16 +1647,7 @@ Repeat:
             ' 2) ABRIR LA CONEXIÓN
             Dim iImagen As Image = Nothing
 
-            ' CConnection.ServerType picks the provider, as in the other members.
-            Dim oCon As Common.DbConnection
-            Select Case CConnection.ServerType
-                Case CConnection.EServerType.MYSQL
-                    oCon = New MySqlConnection(CConnection.ConnectionString)
-                Case CConnection.EServerType.SQL2000, CConnection.EServerType.SQL2005
-                    oCon = New SqlConnection(CConnection.ConnectionString)
-                Case Else
-                    oCon = New OleDbConnection(CConnection.ConnectionString)
-            End Select
+            Dim oCon As Common.DbConnection = NewConnection(CConnection.ConnectionString)
             oCon.Open()
 
             ' 3) ABRIR EL LECTOR (LEEMOS LOS DATOS) 
