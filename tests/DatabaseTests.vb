@@ -16,6 +16,7 @@ Public Class DatabaseTests
         Table.Rows.Add("ServerType", "MySQL")
         Table.Rows.Add("ServerName", "db.example")
         Table.Rows.Add("Password", "secret")
+        Table.Rows.Add("Name", "a=b")
         Dim FilePath As String = Path.GetTempFileName()
         CApplication.SaveApplicationConfig(FilePath, Table)
         Assert.DoesNotContain("secret", File.ReadAllText(FilePath))
@@ -24,29 +25,17 @@ Public Class DatabaseTests
         Assert.Equal("db.example", Config("ServerName"))
         Assert.Equal("MySQL", Config("ServerType"))
         Assert.Equal("secret", CApplication.GetApplicationConfig(FilePath, "Password"))
+        ' "Name" stands inside ServerName, an earlier line, and its value holds "=".
+        Assert.Equal("a=b", CApplication.GetApplicationConfig(FilePath, "Name"))
+        Assert.Equal("a=b", Config("Name"))
+        Assert.Equal("a=b", CApplication.GetApplicationConfigDT(FilePath).Rows(3)("ConfigValue"))
 
         Assert.True(CApplication.SetApplicationConfig(FilePath, "ServerName", "localhost"))
         Assert.Equal("localhost", CApplication.GetApplicationConfig(FilePath, "ServerName"))
         Assert.Equal("secret", CApplication.GetApplicationConfigHT(FilePath)("Password"))
-        Assert.Empty(Messages)
-    End Sub
-
-    <Fact>
-    Public Sub ConfigMatchesTheWholeNameAndKeepsEqualsSignsInValues()
-        Dim Table As New DataTable
-        Table.Columns.Add("ConfigName")
-        Table.Columns.Add("ConfigValue")
-        Table.Rows.Add("UserName", "fentaro")
-        Table.Rows.Add("Name", "a=b")
-        Dim FilePath As String = Path.GetTempFileName()
-        CApplication.SaveApplicationConfig(FilePath, Table)
-
-        Assert.Equal("a=b", CApplication.GetApplicationConfig(FilePath, "Name"))
-        Assert.Equal("a=b", CApplication.GetApplicationConfigHT(FilePath)("Name"))
-        Assert.Equal("a=b", CApplication.GetApplicationConfigDT(FilePath).Rows(1)("ConfigValue"))
         Assert.True(CApplication.SetApplicationConfig(FilePath, "Name", "c"))
-        Dim Config As Hashtable = CApplication.GetApplicationConfigHT(FilePath)
-        Assert.Equal({"fentaro", "c"}, {Config("UserName"), Config("Name")})
+        Config = CApplication.GetApplicationConfigHT(FilePath)
+        Assert.Equal({"localhost", "c"}, {Config("ServerName"), Config("Name")})
         Assert.Empty(Messages)
     End Sub
 
