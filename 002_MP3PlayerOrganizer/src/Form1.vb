@@ -1,5 +1,3 @@
-Imports System.IO.Directory
-
 Public Class Form1
 
     Private Sub Form1_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
