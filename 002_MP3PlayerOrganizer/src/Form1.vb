@@ -57,7 +57,7 @@ Public Class Form1
 
             For i As Integer = 0 To Ar.Length - 1
                 ' Example: chapter 2 with splits "1,3" gives "\MP3 Files\2_1,\MP3 Files\2_3,".
-                Buff &= MP3_Player_Organizer.MP3FileDirectoryName & DGV.Rows(e.RowIndex).Cells(0).Value & "_" & Ar(i) & ","
+                Buff &= MP3FileDirectoryName & DGV.Rows(e.RowIndex).Cells(0).Value & "_" & Ar(i) & ","
             Next
 
             ' Drops the trailing comma the loop leaves.
