@@ -717,7 +717,7 @@ Public Class FormAlquranList
 
             ' The RTF reaches Word through tempRTF.rtf in the application directory, which is
             ' rewritten on every Word render.
-            Dim IsiSurat As String = CInputOutput.GetApplicationDirectoryPath & "tempRTF.rtf"
+            Dim IsiSuratFile As String = CInputOutput.GetApplicationDirectoryPath & "tempRTF.rtf"
             If SuratRTB Is Nothing Then
                 SuratRTB = New System.Windows.Forms.RichTextBox
                 SuratRTB.Visible = False
@@ -730,7 +730,7 @@ Public Class FormAlquranList
                 ' or page 2 onward of "(Semua)". Ayat 1's stored RTF already begins with that
                 ' header, which is where GetRTFHeader takes it from.
                 SuratRTB.Rtf = IIf((Not cbbAyat.Text = "(Semua)" And Not cbbAyat.Text = "1") Or (cbbAyat.Text = "(Semua)" And CurrentPage > 1), GetRTFHeader(NomorSurat) & sb.ToString, sb.ToString)
-                SuratRTB.SaveFile(IsiSurat)
+                SuratRTB.SaveFile(IsiSuratFile)
                 ' A fresh hidden RichTextBox is used for each render.
                 SuratRTB = Nothing
             Catch ex As Exception
@@ -738,12 +738,12 @@ Public Class FormAlquranList
             End Try
             Try
                 If WordControl IsNot Nothing Then
-                    WordControl.document.Range.InsertFile(IsiSurat)
+                    WordControl.document.Range.InsertFile(IsiSuratFile)
                 Else
                     WordControl = New WinWordControl.WinWordControl
                     WordControl.Parent = pnContent1
                     WordControl.Dock = DockStyle.Fill
-                    WordControl.LoadDocument(IsiSurat)
+                    WordControl.LoadDocument(IsiSuratFile)
                     ' SendKeys.SendWait types into whichever window has focus. Word is therefore
                     ' activated, and pending messages are handled, before the keystroke is sent.
                     WinWordControl.WinWordControl.wd.Activate()
