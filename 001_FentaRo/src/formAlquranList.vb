@@ -428,10 +428,7 @@ Public Class FormAlquranList
         Dim sql As String
         sql = "SELECT JumlahAyat FROM SuratHeader WHERE NomorSurat=" & NomorSurat
 
-        Dim JumlahAyat As Integer
-        JumlahAyat = CInt(CCommand.ExecScalar(sql))
-
-        Return JumlahAyat
+        Return CInt(CCommand.ExecScalar(sql))
     End Function
     '****************************************************************************************************************************************************************
     '* Nama Routine : Load_NomorAyat
