@@ -1454,12 +1454,12 @@ Public Class FormAlquranList
 
     Private Sub SaveToImageToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles SaveToImageToolStripMenuItem.Click
         If CurrentSuratImage Is Nothing = False Then
-            Dim ofd As New SaveFileDialog
-            ofd.Filter = "Image File (*.bmp)|*.bmp"
-            If ofd.ShowDialog = Windows.Forms.DialogResult.OK Then
-                CurrentSuratImage.Save(ofd.FileName)
+            Dim sfd As New SaveFileDialog
+            sfd.Filter = "Image File (*.bmp)|*.bmp"
+            If sfd.ShowDialog = Windows.Forms.DialogResult.OK Then
+                CurrentSuratImage.Save(sfd.FileName)
 
-                MsgBox("Data telah disimpan ke : " & ofd.FileName, MsgBoxStyle.Information)
+                MsgBox("Data telah disimpan ke : " & sfd.FileName, MsgBoxStyle.Information)
             End If
         End If
     End Sub
