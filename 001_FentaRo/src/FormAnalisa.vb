@@ -220,14 +220,14 @@ Public Class FormAnalisa
             dtGraphic.Columns.Add("Karakter")
             dtGraphic.Columns.Add("Jumlah Huruf")
             Dim LimitAyat As String = ""
-            Dim HalazaAndTozard As String = "SELECT Ayat,IsiSurat FROM SuratIsi2 WHERE IDSurat=" & NomorSurat
+            Dim SQLIsiSurat As String = "SELECT Ayat,IsiSurat FROM SuratIsi2 WHERE IDSurat=" & NomorSurat
             Dim FiltAyat As String = Nothing
             If cbbAyat.Text <> "(Semua)" Then
                 FiltAyat = " AND Ayat=" & cbbAyat.Text
             Else
                 FiltAyat = " AND (Ayat BETWEEN " & AyatStart & " AND " & AyatEnd & ")"
             End If
-            LimitAyat = HalazaAndTozard & FiltAyat
+            LimitAyat = SQLIsiSurat & FiltAyat
 
             Dim F1 As New Font("HQPB1", 20) 'Huruf Baru
             Dim F2 As New Font("HQPB2", 20) '65 - 122
