@@ -159,7 +159,7 @@ Public Class FormAnalisa
     End Function
 
 
-    Private Sub Analisa_DistribusiHurufHijriah()
+    Private Sub Analisa_DistribusiHurufHijaiyah()
         Try
             'BERSIH2
             DGV.DataSource = Nothing 'Clear
@@ -678,7 +678,7 @@ Public Class FormAnalisa
         Select Case cbbAnalisa.Text
             Case "Distribusi Huruf Hijaiyah"
                 cbDenganBismilah.Visible = True
-                Analisa_DistribusiHurufHijriah()
+                Analisa_DistribusiHurufHijaiyah()
 
             Case "Analisa Distribusi Kata"
                 cbDenganBismilah.Visible = False
