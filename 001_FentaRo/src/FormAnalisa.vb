@@ -1001,14 +1001,14 @@ Public Class FormAnalisa
         lbStatus.Visible = False
 
         'GENERATE TABLE
-        Dim JumlahHurufPerKata As System.Collections.ICollection = MyHashTable.Values
+        Dim JumlahPerKata As System.Collections.ICollection = MyHashTable.Values
         Dim Kata As System.Collections.ICollection = MyHashTable.Keys
         Dim dtKata As New DataTable
         dtKata.Columns.Add("Kata")
         dtKata.Columns.Add("Jumlah")
         ' The count column takes the type of the first stored value, so the grid sorts it as a
         ' number rather than as text.
-        dtKata.Columns(1).DataType = Enumerable.ElementAtOrDefault(Enumerable.Cast(Of Object)(JumlahHurufPerKata), 0).GetType
+        dtKata.Columns(1).DataType = Enumerable.ElementAtOrDefault(Enumerable.Cast(Of Object)(JumlahPerKata), 0).GetType
 
         Dim dr As DataRow = Nothing
         ' Rows follow Hashtable order, which is neither text order nor count order. Keys and
@@ -1016,7 +1016,7 @@ Public Class FormAnalisa
         For i As Integer = 0 To Kata.Count - 1
             dr = dtKata.NewRow
             dr(0) = Enumerable.ElementAtOrDefault(Enumerable.Cast(Of Object)(Kata), i)
-            dr(1) = Enumerable.ElementAtOrDefault(Enumerable.Cast(Of Object)(JumlahHurufPerKata), i)
+            dr(1) = Enumerable.ElementAtOrDefault(Enumerable.Cast(Of Object)(JumlahPerKata), i)
             dtKata.Rows.Add(dr)
         Next
 
