@@ -1008,15 +1008,15 @@ Public Class FormAnalisa
         dtKata.Columns.Add("Jumlah")
         ' The count column takes the type of the first stored value, so the grid sorts it as a
         ' number rather than as text.
-        dtKata.Columns(1).DataType = Enumerable.ElementAtOrDefault(Enumerable.Cast(Of Object)(JumlahPerKata), 0).GetType
+        dtKata.Columns(1).DataType = JumlahPerKata.Cast(Of Object)().ElementAtOrDefault(0).GetType
 
         Dim dr As DataRow = Nothing
         ' Rows follow Hashtable order, which is neither text order nor count order. Keys and
         ' Values enumerate in matching order, so each word keeps its own count.
         For i As Integer = 0 To Kata.Count - 1
             dr = dtKata.NewRow
-            dr(0) = Enumerable.ElementAtOrDefault(Enumerable.Cast(Of Object)(Kata), i)
-            dr(1) = Enumerable.ElementAtOrDefault(Enumerable.Cast(Of Object)(JumlahPerKata), i)
+            dr(0) = Kata.Cast(Of Object)().ElementAtOrDefault(i)
+            dr(1) = JumlahPerKata.Cast(Of Object)().ElementAtOrDefault(i)
             dtKata.Rows.Add(dr)
         Next
 
