@@ -1,6 +1,5 @@
 Imports System.Data.OleDb
 Imports System.Text
-Imports FentaRo.ClientDB
 
 
 Public Class FormAnalisa
