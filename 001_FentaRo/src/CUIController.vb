@@ -258,7 +258,7 @@ Public Class CUIController
     ''' item per Add.
     ''' </summary>
     Public Class StandardColumnPropertiesAdded
-        Public Enum AccceptType
+        Public Enum AcceptType
             [Equal]
         End Enum
         Public Delegate Function AcceptInvoke(Object1 As Object, Object2 As Object) As Object
