@@ -22,7 +22,7 @@ Public Class CUIController
         ''' All these lists must stay the same length, and Count reads only VisibleList.
         ''' </summary>
         Private VisibleList, HeaderTextList, TableFieldNameList, WidthList, ControlTypeList, ComboboxSourceList, _
-        MultiLineList, IsMusBeInputtedList, InputFilterList, SQLALiasList, DataTypeList, IsOneBooleanValuesList, ValidationFunctionList As New ArrayList
+        MultiLineList, IsMustBeInputtedList, InputFilterList, SQLALiasList, DataTypeList, IsOneBooleanValuesList, ValidationFunctionList As New ArrayList
 
         Public Sub Add(ByVal Visible As Boolean, ByVal HeaderText As String, ByVal TableFieldName As String, ByVal HeaderWidth As Single, _
         ByVal ControlType As EControlType, ByVal ComboboxSource As String, ByVal MultiLine As Boolean, ByVal IsMustBeInputted As Boolean, _
@@ -36,7 +36,7 @@ Public Class CUIController
             ControlTypeList.Add(ControlType)
             ComboboxSourceList.Add(ComboboxSource)
             MultiLineList.Add(MultiLine)
-            IsMusBeInputtedList.Add(IsMustBeInputted)
+            IsMustBeInputtedList.Add(IsMustBeInputted)
             InputFilterList.Add(InputFilter)
             SQLALiasList.Add(SQLAlias)
             DataTypeList.Add(DataType)
@@ -51,7 +51,7 @@ Public Class CUIController
             ControlTypeList.Clear()
             ComboboxSourceList.Clear()
             MultiLineList.Clear()
-            IsMusBeInputtedList.Clear()
+            IsMustBeInputtedList.Clear()
             InputFilterList.Clear()
             SQLALiasList.Clear()
             DataTypeList.Clear()
@@ -98,9 +98,9 @@ Public Class CUIController
                 Return MultiLineList(Index)
             End Get
         End Property
-        ReadOnly Property IsMusBeInputted(ByVal Index As Integer) As Boolean
+        ReadOnly Property IsMustBeInputted(ByVal Index As Integer) As Boolean
             Get
-                Return IsMusBeInputtedList(Index)
+                Return IsMustBeInputtedList(Index)
             End Get
         End Property
         ReadOnly Property InputFilter(ByVal Index As Integer) As String
