@@ -264,15 +264,15 @@ Public Class CUIController
         Public Delegate Function AcceptInvoke(Object1 As Object, Object2 As Object) As Object
         Public Delegate Function AcceptInvokeObject1() As Object
         Public Delegate Function AcceptInvokeObject2() As Object
-        Private IsVisibleList, IsReadOnlyList, TitleList, ColumPropertiesTriggerIndexList, InvokerList, InvokerObject1List, InvokerObject2List As New ArrayList
+        Private IsVisibleList, IsReadOnlyList, TitleList, ColumnPropertiesTriggerIndexList, InvokerList, InvokerObject1List, InvokerObject2List As New ArrayList
 
         Public Sub Add(ByVal IsVisible As Boolean, ByVal IsReadOnly As Boolean, ByVal Title As String, _
-        ByVal ColumPropertiesTriggerIndex As Integer, ByVal Invoker As AcceptInvoke, ByVal InvokerObject1 As AcceptInvokeObject1, _
+        ByVal ColumnPropertiesTriggerIndex As Integer, ByVal Invoker As AcceptInvoke, ByVal InvokerObject1 As AcceptInvokeObject1, _
         ByVal InvokerObject2 As AcceptInvokeObject2)
             IsVisibleList.Add(IsVisible)
             IsReadOnlyList.Add(IsReadOnly)
             TitleList.Add(Title)
-            ColumPropertiesTriggerIndexList.Add(ColumPropertiesTriggerIndex)
+            ColumnPropertiesTriggerIndexList.Add(ColumnPropertiesTriggerIndex)
             InvokerList.Add(Invoker)
             InvokerObject1List.Add(InvokerObject1)
             InvokerObject2List.Add(InvokerObject2)
@@ -281,7 +281,7 @@ Public Class CUIController
             IsVisibleList.Clear()
             IsReadOnlyList.Clear()
             TitleList.Clear()
-            ColumPropertiesTriggerIndexList.Clear()
+            ColumnPropertiesTriggerIndexList.Clear()
             InvokerList.Clear()
             InvokerObject1List.Clear()
             InvokerObject2List.Clear()
@@ -307,7 +307,7 @@ Public Class CUIController
         End Property
         ReadOnly Property ColumnPropertiesTriggerIndex(ByVal Index As Integer) As Integer
             Get
-                Return ColumPropertiesTriggerIndexList(Index)
+                Return ColumnPropertiesTriggerIndexList(Index)
             End Get
         End Property
         ReadOnly Property Invoker(ByVal Index As Integer) As AcceptInvoke
