@@ -180,7 +180,7 @@ Public Class CStrings
     ''' <summary>
     ''' التأكد من أن النص يتكون من حروف و ارقام
     ''' </summary>
-    Public Shared Function IsAlphaNumberic([String] As String) As Boolean
+    Public Shared Function IsAlphaNumeric([String] As String) As Boolean
         For X As Integer = 0 To [String].Length - 1
             ' Accepts only ASCII letters and digits. An empty string returns True.
             If Not CStrings.IsNumeric([String].Substring(X, 1)) AndAlso Not (AscW([String].Substring(X, 1)) >= AscW("A") AndAlso AscW([String].Substring(X, 1)) <= AscW("Z") OrElse AscW([String].Substring(X, 1)) >= AscW("a") AndAlso AscW([String].Substring(X, 1)) <= AscW("z")) Then
@@ -194,7 +194,7 @@ Public Class CStrings
     ''' </summary>
     Public Shared Function IsLetters([String] As String) As Boolean
         ' An empty string gives False. Only ASCII letters pass; a digit anywhere fails, e.g. "a1".
-        Return [String] <> "" AndAlso CStrings.IsAlphaNumberic([String]) AndAlso Not CStrings.HasNumbers([String])
+        Return [String] <> "" AndAlso CStrings.IsAlphaNumeric([String]) AndAlso Not CStrings.HasNumbers([String])
     End Function
 #End Region
 
@@ -580,20 +580,20 @@ Public Class CStrings
         Dim Temp As String = Nothing
         Dim RS As Boolean = True
         While StartPos <= Text_1.Length - 1
-            If Not IsAlphaNumberic(Text_1(StartPos)) Then RS = True
+            If Not IsAlphaNumeric(Text_1(StartPos)) Then RS = True
             If RS = True Then
-                While StartPos + 1 <= Text_1.Length - 1 AndAlso Not IsAlphaNumberic(Text_1(StartPos)) AndAlso Not IsAlphaNumberic(Text_1(StartPos + 1))
+                While StartPos + 1 <= Text_1.Length - 1 AndAlso Not IsAlphaNumeric(Text_1(StartPos)) AndAlso Not IsAlphaNumeric(Text_1(StartPos + 1))
                     StartPos += 1
                 End While
-                If StartPos + 1 <= Text_1.Length - 1 OrElse IsAlphaNumberic(Text_1(StartPos)) Then
+                If StartPos + 1 <= Text_1.Length - 1 OrElse IsAlphaNumeric(Text_1(StartPos)) Then
                     Temp = Nothing
-                    If Not IsAlphaNumberic(Text_1(StartPos)) Then StartPos += 1
+                    If Not IsAlphaNumeric(Text_1(StartPos)) Then StartPos += 1
                     Temp = Text_1(StartPos)
                     ' On a first-character mismatch, RS goes False and the rest of that word is
                     ' skipped until a boundary.
                     If Temp = Text_2(0) Then
                         StartPos += 1
-                        While StartPos <= Text_1.Length - 1 AndAlso IsAlphaNumberic(Text_1(StartPos))
+                        While StartPos <= Text_1.Length - 1 AndAlso IsAlphaNumeric(Text_1(StartPos))
                             Temp += Text_1(StartPos)
                             StartPos += 1
                         End While
