@@ -52,14 +52,14 @@ Public Class CGeneral
     Public Shared Function ClosestIntegerValue(ByVal Inputx As Long) As Long
         Dim i As Integer
 
-        Dim StringBannas As String = CStr(Inputx)
-        Dim LengthBannas As Integer = StringBannas.Length
+        Dim InputString As String = CStr(Inputx)
+        Dim InputLength As Integer = InputString.Length
         Dim AdditionalNumber As Integer
-        AdditionalNumber = Mid(StringBannas, 1, 1) + 1
+        AdditionalNumber = Mid(InputString, 1, 1) + 1
 
         Dim result As Long = 0
         result = AdditionalNumber
-        For i = 1 To LengthBannas - 1
+        For i = 1 To InputLength - 1
             result *= 10
         Next
 
