@@ -117,8 +117,7 @@ Public Class CImageManipulation
             gr.Dispose() : CUIController.ReleaseComObject(gr) : gr = Nothing : GC.Collect()
         End Try
 
-        Dim _Bmp As Bitmap = _Bitmap : _Bitmap = Nothing
-        Return _Bmp
+        Return _Bitmap
     End Function
 
 End Class
