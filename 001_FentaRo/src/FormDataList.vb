@@ -421,18 +421,18 @@ Public Class FormDataList
         End If
         '------------------------------------------
         Command = Command1 & Command2 & Command3
-        Dim IsFromCache As Boolean = False
+        Dim IsExecSuccess As Boolean = False
         Dim DT As New DataTable
         DT.Columns.Add("Nama Bab")
         DT.Columns.Add("Isi Bab")
         Try
-            DT = CCommand.ExecDataAdapter(Command, IsFromCache, False, Nothing)
+            DT = CCommand.ExecDataAdapter(Command, IsExecSuccess, False, Nothing)
         Catch ex As Exception
             MsgBox(ex.Message, MsgBoxStyle.Critical)
         End Try
-        ' The result form opens only when ExecDataAdapter leaves IsFromCache True. After a failed
+        ' The result form opens only when ExecDataAdapter leaves IsExecSuccess True. After a failed
         ' query, the message box is shown and the method stops here.
-        If IsFromCache = False Then
+        If IsExecSuccess = False Then
             Exit Sub
         End If
         If IsShowLink Then
