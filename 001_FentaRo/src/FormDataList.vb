@@ -517,10 +517,10 @@ Public Class FormDataList
     End Sub
 
     Private Sub FindTextToolStripMenuItem_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles FindTextToolStripMenuItem.Click
-        Dim NomorHeader As Integer = -1
+        Dim NomorBab As Integer = -1
         If CurrentNode.Level = 1 Then
-            NomorHeader = CInt(CurrentNode.Tag)
-            Me.Do_FindText(NomorHeader, -1, False)
+            NomorBab = CInt(CurrentNode.Tag)
+            Me.Do_FindText(NomorBab, -1, False)
         End If
     End Sub
 
