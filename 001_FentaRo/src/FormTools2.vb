@@ -34,7 +34,7 @@ Public Class FormTools2
             Call CCommand.ExecNonQuery("DELETE FROM SuratIsi WHERE IDSurat=" & NomorSurat)
             txtLog.Text &= "Deleting Done" & vbNewLine
 
-            Dim StrArr As String() = OpenWordAnsSplitIt(txtpathFile.Text)
+            Dim StrArr As String() = OpenWordAndSplitIt(txtpathFile.Text)
             ' The last piece after the final separator is not counted as a verse: text "a   b   c
             ' " splits into 4 pieces and reports 3.
             txtLog.Text &= "Banyak Ayat : " & StrArr.Length - 1 & vbNewLine
@@ -66,7 +66,7 @@ Public Class FormTools2
     ''' Opens the file in Word and returns its whole text split on three spaces; returns Nothing
     ''' when Word cannot start or the file fails to open.
     ''' </summary>
-    Private Function OpenWordAnsSplitIt(ByVal FilePath As String) As String()
+    Private Function OpenWordAndSplitIt(ByVal FilePath As String) As String()
         Dim ArrStr As String() = Nothing
         Dim WordDocs As Word.Document
         Dim WordApps As Word.Application
