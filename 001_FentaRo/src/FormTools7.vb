@@ -16,8 +16,8 @@ Public Class FormTools7
 
         ' The file name is appended directly, so the directory path must already end with a
         ' separator.
-        Dim ConStringx = CInputOutput.GetApplicationDirectoryPath() & "DA2301111.mdb"
-        Dim connString As String = "Provider=Microsoft.Jet.OLEDB.4.0;Data Source=" & ConStringx
+        Dim DBFilePath = CInputOutput.GetApplicationDirectoryPath() & "DA2301111.mdb"
+        Dim connString As String = "Provider=Microsoft.Jet.OLEDB.4.0;Data Source=" & DBFilePath
 
         Dim conn As New OleDbConnection(connString)
         Dim cmd As New OleDbCommand
