@@ -82,7 +82,7 @@ Public Class FormMain
     End Sub
 
 #Region "Menu Tampilkan Jam"
-    Private Sub lbbCloseClock_LinkClicked(ByVal sender As System.Object, _
+    Private Sub llbCloseClock_LinkClicked(ByVal sender As System.Object, _
                                           ByVal e As System.Windows.Forms.LinkLabelLinkClickedEventArgs) _
                                           Handles llbCloseClock.LinkClicked
 
