@@ -6,7 +6,7 @@ Imports System.IO
 
 ''' <summary>
 ''' Every member is Shared. Each call opens its own connection from CConnection.ConnectionString and
-''' closes it in Finally. CConnection.ServerType picks the provider: MYSQL uses Connector/NET,
+''' closes it in Finally. CConnection.ServerType picks the provider: MySQL uses Connector/NET,
 ''' SQL2000 and SQL2005 use SqlClient, and every other value uses OLE DB. Most methods show
 ''' errors in a message box and do not rethrow, so callers only see the default return value.
 ''' </summary>
@@ -78,7 +78,7 @@ Public Class CCommand
         GetFieldSize = 0
 
         Select Case CConnection.ServerType
-            Case CConnection.EServerType.MYSQL
+            Case CConnection.EServerType.MySQL
                 ' Reads the column's maximum character length from information_schema for the
                 ' current database. Table and column names are passed as parameters.
                 SQL = "SELECT CHARACTER_MAXIMUM_LENGTH FROM information_schema.COLUMNS " + _
@@ -190,7 +190,7 @@ Public Class CCommand
         ' the server answers a query, not only that the connection opens.
         TestConnection = True
         Select Case CConnection.ServerType
-            Case CConnection.EServerType.MYSQL
+            Case CConnection.EServerType.MySQL
                 Dim MySQLConnection As MySqlConnection
                 Dim MySQLCommand As MySqlCommand
                 MySQLConnection = New MySqlConnection(CConnection.ConnectionString)
@@ -286,7 +286,7 @@ Public Class CCommand
         ExecScalar = Nothing
 
         Select Case CConnection.ServerType
-            Case CConnection.EServerType.MYSQL
+            Case CConnection.EServerType.MySQL
                 ' MySQL .net
                 Dim MySQLConnection As MySqlConnection
                 Dim MySQLCommand As MySqlCommand
@@ -410,7 +410,7 @@ Public Class CCommand
         ' message is shown, and the method returns Nothing.
         ExecScalarWithParameter = Nothing
         Select Case CConnection.ServerType
-            Case CConnection.EServerType.MYSQL
+            Case CConnection.EServerType.MySQL
                 ' MySQL .net
                 Dim MySQLConnection As MySqlConnection
                 Dim MySQLCommand As MySqlCommand
@@ -542,7 +542,7 @@ Public Class CCommand
         ExecDataAdapter = New DataTable
         IsSuccess = False
         Select Case CConnection.ServerType
-            Case CConnection.EServerType.MYSQL
+            Case CConnection.EServerType.MySQL
                 ' MySQL .net
                 Dim MySQLConnection As MySqlConnection
                 Dim MySQLCommand As MySqlCommand
@@ -678,7 +678,7 @@ Public Class CCommand
         ' error the message is shown and whatever was filled so far is returned, never Nothing.
         ExecDataReader = New DataTable
         Select Case CConnection.ServerType
-            Case CConnection.EServerType.MYSQL
+            Case CConnection.EServerType.MySQL
                 ' MySQL .net
                 Dim MySQLConnection As MySqlConnection
                 Dim MySQLCommand As MySqlCommand
@@ -855,7 +855,7 @@ Public Class CCommand
         ' an empty table is returned.
         ExecDataReaderHT = New Hashtable
         Select Case CConnection.ServerType
-            Case CConnection.EServerType.MYSQL
+            Case CConnection.EServerType.MySQL
                 ' MySQL .net
                 Dim MySQLConnection As MySqlConnection
                 Dim MySQLCommand As MySqlCommand
@@ -984,7 +984,7 @@ Public Class CCommand
         ' count is discarded, so an UPDATE that matches no rows still returns True.
         ExecNonQuery = False
         Select Case CConnection.ServerType
-            Case CConnection.EServerType.MYSQL
+            Case CConnection.EServerType.MySQL
                 ' MySQL .net
                 Dim MySQLConnection As MySqlConnection
                 Dim MySQLCommand As MySqlCommand
@@ -1081,7 +1081,7 @@ Public Class CCommand
         ' The command type chosen here must match the branch in ExecInsertOrUpdate that receives
         ' it. Both read CConnection.ServerType.
         Select Case CConnection.ServerType
-            Case CConnection.EServerType.MYSQL
+            Case CConnection.EServerType.MySQL
                 GenerateSQLInsertCommand = New MySqlCommand
             Case CConnection.EServerType.SQL2000, CConnection.EServerType.SQL2005
                 GenerateSQLInsertCommand = New SqlCommand
@@ -1149,7 +1149,7 @@ Public Class CCommand
         Dim IsSupportAddWithValue As Boolean = True
 
         Select Case CConnection.ServerType
-            Case CConnection.EServerType.MYSQL
+            Case CConnection.EServerType.MySQL
                 ' MySQL .net
                 Dim MySQLConnection As MySqlConnection
                 Dim MySQLCommand As MySqlCommand
@@ -1247,7 +1247,7 @@ Public Class CCommand
     ''' </summary>
     Private Shared Function NewConnection(ByVal ConnectionString As String) As Common.DbConnection
         Select Case CConnection.ServerType
-            Case CConnection.EServerType.MYSQL
+            Case CConnection.EServerType.MySQL
                 Return New MySqlConnection(ConnectionString)
             Case CConnection.EServerType.SQL2000, CConnection.EServerType.SQL2005
                 Return New SqlConnection(ConnectionString)
@@ -1314,7 +1314,7 @@ Public Class CCommand
     Overloads Shared Function BlobToFile(ByVal SqlSelectQuery As String, ByVal FileName As String) As Boolean
         BlobToFile = False
         Select Case CConnection.ServerType
-            Case CConnection.EServerType.MYSQL
+            Case CConnection.EServerType.MySQL
                 ' MySQL .net do not support BLOB OBJECT generally 
                 Dim MySQLConnection As MySqlConnection
                 Dim MySQLCommand As MySqlCommand
@@ -1455,7 +1455,7 @@ Public Class CCommand
         ' gives Nothing.
         BlobToImage = Nothing
         Select Case CConnection.ServerType
-            Case CConnection.EServerType.MYSQL
+            Case CConnection.EServerType.MySQL
                 ' MySQL .net do not support BLOB OBJECT generally 
                 Dim MySQLConnection As MySqlConnection
                 Dim MySQLCommand As MySqlCommand
