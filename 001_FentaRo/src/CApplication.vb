@@ -153,8 +153,7 @@ Public Class CApplication
     Public Shared Function SetApplicationConfig(ByVal Path As String, ByVal ParameterName As String, ByVal ParameterValue As String) As Boolean
         Try
 
-            Dim Path1 As String = Path
-            Dim str As String = IO.File.ReadAllText(Path1)
+            Dim str As String = IO.File.ReadAllText(Path)
             ' Unlike the readers, key and IV are passed as arguments here rather than through the
             ' Key and IV properties.
             str = CCryptography.Rijndael.Decrypt(str, CApplication.SavedKeyApplicationSetting, CApplication.SavedIVApplicationSetting)
@@ -169,7 +168,7 @@ Public Class CApplication
                     str = Join(DefaultConf, vbLf)
                     ' The file is rewritten only when a line matched. Otherwise the function
                     ' returns False.
-                    IO.File.WriteAllText(Path1, CCryptography.Rijndael.Encrypt(str, CApplication.SavedKeyApplicationSetting, CApplication.SavedIVApplicationSetting, "", ""))
+                    IO.File.WriteAllText(Path, CCryptography.Rijndael.Encrypt(str, CApplication.SavedKeyApplicationSetting, CApplication.SavedIVApplicationSetting, "", ""))
                     Return True
                 End If
             Next
