@@ -3,18 +3,18 @@
 ''' together.
 ''' </summary>
 Public Class CTwoArraylist
-    Private str1 As New ArrayList
-    Private str2 As New ArrayList
+    Private FirstValues As New ArrayList
+    Private SecondValues As New ArrayList
 
     Public Sub Add(ByVal FirstValue As String, ByVal SecondValue As Object)
-        str1.Add(FirstValue) : str2.Add(SecondValue)
+        FirstValues.Add(FirstValue) : SecondValues.Add(SecondValue)
     End Sub
     Public Sub Clear()
-        str1.Clear() : str2.Clear()
+        FirstValues.Clear() : SecondValues.Clear()
     End Sub
     Default Public ReadOnly Property Item1(ByVal Index As Integer) As String
         Get
-            Return str1(Index)
+            Return FirstValues(Index)
         End Get
     End Property
     ''' <summary>
@@ -22,13 +22,13 @@ Public Class CTwoArraylist
     ''' </summary>
     Public ReadOnly Property Item2(ByVal Index As Integer)
         Get
-            Return str2(Index)
+            Return SecondValues(Index)
         End Get
     End Property
     Public ReadOnly Property Count As Integer
         Get
-            ' str1 alone suffices because both lists always hold the same count.
-            Return str1.Count
+            ' FirstValues alone suffices because both lists always hold the same count.
+            Return FirstValues.Count
         End Get
     End Property
 End Class
