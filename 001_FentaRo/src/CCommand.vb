@@ -18,7 +18,7 @@ Public Class CCommand
     ''' <param name="IsShowErrorMessage"></param>
     ''' <remarks></remarks>
     Public Overloads Shared Sub CompactDatabase(Optional ByVal IsShowErrorMessage As Boolean = False)
-        Dim Microsoft_Office_Interop_Access_Dao As Access.Application
+        Dim AccessApplication As Access.Application
         Dim DatabaseFileName As String
         Dim DatabaseTempFileName As String
         Try
@@ -35,10 +35,10 @@ Public Class CCommand
             While File.Exists(DatabaseTempFileName) = True
                 DatabaseTempFileName = CInputOutput.GetApplicationDirectoryPath() + "temp" + CStr(CGeneral.GetRandomNumber) + ".ldb"
             End While
-            Microsoft_Office_Interop_Access_Dao = New Access.Application
+            AccessApplication = New Access.Application
             ' The compacted copy goes to the temporary file first, and the original file is not
             ' touched until this step succeeds.
-            Microsoft_Office_Interop_Access_Dao.DBEngine.CompactDatabase(DatabaseFileName, DatabaseTempFileName)
+            AccessApplication.DBEngine.CompactDatabase(DatabaseFileName, DatabaseTempFileName)
             ' The original is overwritten with the compacted copy. If this copy fails, the
             ' temporary file is left behind, because the delete below only runs after a successful
             ' copy.
