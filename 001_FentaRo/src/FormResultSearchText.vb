@@ -156,8 +156,8 @@ Public Class FormResultSearchText
                 ' In RTF mode the text before the first "\sa100" in the first row is used as the
                 ' document preamble for the whole result, so every row is expected to share that
                 ' preamble.
-                Dim Lenght As String = Split(dtData.Rows(0).Item(2), "\sa100")(0)
-                TempString.Append(Lenght)
+                Dim RTFHeader As String = Split(dtData.Rows(0).Item(2), "\sa100")(0)
+                TempString.Append(RTFHeader)
 
             End If
 
