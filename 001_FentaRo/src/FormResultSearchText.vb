@@ -22,7 +22,7 @@ Public Class FormResultSearchText
         Me.AcceptTextData = AcceptorTextData
         Me.IsDataTextVisible = IsDataTextVisible
         Me.IsRTF = IsRTF
-        Me.IsAutoHightLight = IsAutoHighLight
+        Me.IsAutoHighLight = IsAutoHighLight
 
         'Init UCRichText
 
@@ -123,7 +123,7 @@ Public Class FormResultSearchText
     Private HeaderTitle As String = Nothing
     Private DataTitle As String = Nothing
     Private IsDataTextVisible As Boolean = True
-    Private IsAutoHightLight As Boolean = False
+    Private IsAutoHighLight As Boolean = False
 #End Region
 
 #Region "Method"
@@ -263,7 +263,7 @@ Public Class FormResultSearchText
     Private Sub FormResultSearchText_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.Load
         ' Highlighting runs here, once the box has its window: it colours the text already in the
         ' box, and Mono drops colours given before the window is made.
-        If IsAutoHightLight Then
+        If IsAutoHighLight Then
             Call HighLightText()
         End If
         Me.IsFormAlreadyLoad = True
