@@ -206,7 +206,7 @@ Public Class UCRichText
 
     Private Sub Calculate_Link()
         Try
-            Dim FontStyle As Font = txtContent.Font
+            Dim vFont As Font = txtContent.Font
             Dim currentLengthText As Integer = 0
             For NomorLine As Integer = 0 To txtContent.Lines.Length - 1
                 ' A marker counts only with its closing "#" on the same line; a line whose marker
@@ -231,7 +231,7 @@ Public Class UCRichText
                     Me.ARLinkPositionLine.Add(NomorLine)
                     ' This is the pixel width of the text before the marker, and DrawLink uses it
                     ' as the label's Left.
-                    Me.ARLinkPositionIndex.Add(TextRenderer.MeasureText(GabunganKata, FontStyle).Width)
+                    Me.ARLinkPositionIndex.Add(TextRenderer.MeasureText(GabunganKata, vFont).Width)
                     Me.ARLinkTitle.Add(vSplit(2))
                     Me.ARLinkID.Add(vSplit(1))
                 Else
