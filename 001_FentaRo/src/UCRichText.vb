@@ -143,7 +143,7 @@ Public Class UCRichText
         Dim vFont As Font = txtContent.Font
         Dim currentLengthText As Integer
         Dim lines = txtContent.Lines
-        Dim template As Integer = FirstIndex - 1
+        Dim BaseIndex As Integer = FirstIndex - 1
         currentLengthText = 0
         Dim vHeight As Single = Me.txtContent.DisplayRectangle.Height
         Dim vWidth As Single = Me.txtContent.DisplayRectangle.Width
@@ -160,7 +160,7 @@ Public Class UCRichText
             ' marks a line without a link.
             If ARLinkPositionLine.Item(x) <> -1 Then
                 ' Only the Y of this position is used, to place the label on line x.
-                ptPosition = txtContent.GetPositionFromCharIndex(template + currentLengthText - 1)
+                ptPosition = txtContent.GetPositionFromCharIndex(BaseIndex + currentLengthText - 1)
                 LinkTitle = ARLinkTitle.Item(x)
                 'Tambah Di Form
                 label = New LinkLabel
