@@ -1444,7 +1444,7 @@ Public Class FormAlquranList
             Exit Sub
         End If
 
-        Dim IsWithSubJudul As Boolean = CBool(IIf(cbbTypeTerjemah.SelectedIndex = 0, True, False))
+        Dim IsWithSubJudul As Boolean = (cbbTypeTerjemah.SelectedIndex = 0)
 
         Dim f As New FormResultSearchText(Me, "Hasil pencarian untuk kata : " & SearchText, SearchText, Dt, "Surat", "Ayat", False, Nothing, True, IsWithSubJudul, False)
 
